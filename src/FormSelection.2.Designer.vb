@@ -1,0 +1,62 @@
+Partial Class FormSelection
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SSTab1 As System.Windows.Forms.TabControl
+    Friend WithEvents TabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents TabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents optAutomatico As System.Windows.Forms.RadioButton
+    Friend WithEvents optManuale As System.Windows.Forms.RadioButton
+    Friend WithEvents lblSelectionMode As System.Windows.Forms.Label
+    Friend WithEvents btnCompute As System.Windows.Forms.Button
+    Friend WithEvents lblFamModelli As System.Windows.Forms.Label
+    Friend WithEvents frameInput As System.Windows.Forms.Panel
+    Friend WithEvents lblFrequency As System.Windows.Forms.Label
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents opt60Hz As System.Windows.Forms.RadioButton
+    Friend WithEvents opt50Hz As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel5 As System.Windows.Forms.Panel
+    Friend WithEvents optSPH As System.Windows.Forms.RadioButton
+    Friend WithEvents optSPL As System.Windows.Forms.RadioButton
+    Friend WithEvents lblReFrigerante As System.Windows.Forms.Label
+    Friend WithEvents lblFluidoAlCon As System.Windows.Forms.Label
+    Friend WithEvents Panel4 As System.Windows.Forms.Panel
+    Friend WithEvents optR407C As System.Windows.Forms.RadioButton
+    Friend WithEvents optR134a As System.Windows.Forms.RadioButton
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents optAcqua As System.Windows.Forms.RadioButton
+    Friend WithEvents optAria As System.Windows.Forms.RadioButton
+    Friend WithEvents lblDatiInput As System.Windows.Forms.Label
+    Friend WithEvents lblModel As System.Windows.Forms.Label
+    Friend WithEvents cmbModel As System.Windows.Forms.ComboBox
+    Friend WithEvents optPSH As System.Windows.Forms.RadioButton
+    Friend WithEvents optPST As System.Windows.Forms.RadioButton
+
+    Friend WithEvents pnlComandi As ToolStrip
+    Friend WithEvents tsbtnCanc As ToolStripButton
+    Friend WithEvents tsbtnDesel As ToolStripButton
+    Friend WithEvents tsbtnSel As ToolStripButton
+    Friend WithEvents lblTempAirAcqRaffCond As Label
+    Friend WithEvents lblTempCond As Label
+    Friend WithEvents lblUMREL As Label
+    Friend WithEvents lblTempAsp As Label
+    Friend WithEvents lblPressAsp As Label
+    Friend WithEvents lblDewPoint As Label
+    Friend WithEvents lblTempAirIngEssic As Label
+    Friend WithEvents lblAirWorkPressure As Label
+    Friend WithEvents lblAirFlow As Label
+    Friend WithEvents lblCondtions As Label
+    Friend WithEvents lblCoeffSporCond As Label
+    Friend WithEvents txtUMREL As TextBox
+    Friend WithEvents txtTempAsp As TextBox
+    Friend WithEvents txtPressAsp As TextBox
+    Friend WithEvents txtAirWorkPressure As TextBox
+    Friend WithEvents txtTempAirIngEssic As TextBox
+    Friend WithEvents txtDewPoint As TextBox
+    Friend WithEvents txtCoeffSporCond As TextBox
+    Friend WithEvents txtTempCond As TextBox
+    Friend WithEvents txtTempAirAcqRaffCond As TextBox
+    Friend WithEvents txtAirFlow As TextBox
+    Friend WithEvents cmbAirFlow As ComboBox
+End Class
