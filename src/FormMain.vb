@@ -129,14 +129,14 @@ Public Class FormMain
                 strLogo = Node("logo").InnerText
                 ' Image file names in the brand element are relative to the Resources folder under
                 ' the current directory.
-                strLogo = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & strLogo
-                strImagePST = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & Node("PST").InnerText
-                strImageQSR = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & Node("QSR").InnerText
-                strImageSPE = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & Node("SPE").InnerText
-                strImageSPH = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & Node("SPH").InnerText
-                strImageSPL = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & Node("SPL").InnerText
+                strLogo = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & strLogo
+                strImagePST = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & Node("PST").InnerText
+                strImageQSR = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & Node("QSR").InnerText
+                strImageSPE = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & Node("SPE").InnerText
+                strImageSPH = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & Node("SPH").InnerText
+                strImageSPL = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & Node("SPL").InnerText
 
-                strImagePSH = My.Computer.FileSystem.CurrentDirectory & "\Resources\" & Node("PSH").InnerText
+                strImagePSH = My.Computer.FileSystem.CurrentDirectory & "/Resources/" & Node("PSH").InnerText
 
 
                 PictureBox1.Image = Image.FromFile(strLogo)

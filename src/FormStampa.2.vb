@@ -1,5 +1,5 @@
 Imports PdfSharp
-Imports PdfSharp.Drawing
+Imports PdfSharp.Drawing, Point = PdfSharp.Drawing.XPoint
 Imports PdfSharp.Pdf
 Imports System.Data.OleDb
 Imports Microsoft.VisualBasic.FileIO
@@ -17,7 +17,7 @@ Partial Public Class FormStampa
     ''' not caught below ends the method with nothing saved for the current model.
     ''' </summary>
     Private Sub creaPDF()
-
+        FontResolver.Imposta()
         ' This becomes True only when the brand matches, the first lookup returned rows and the
         ' user answered Yes. Every filter block below is drawn only while it is True.
         Dim FilterTrovato As Boolean = False
@@ -97,14 +97,14 @@ Partial Public Class FormStampa
             ' section title and 9 pt for label, value and unit rows. 10 pt is used for the header
             ' block, 7 pt italic for the second-language line, 8.5 pt italic for the filter
             ' recommendation and 7 pt regular for the footer.
-            Dim font As New XFont("Arial", 14, XFontStyle.Regular)
-            Dim fontBold As New XFont("Arial", 14, XFontStyle.Bold)
-            Dim fontUnder As New XFont("Arial", 12, XFontStyle.Underline)
-            Dim font_piccolo As New XFont("Arial", 9, XFontStyle.Regular)
-            Dim font_Medio As New XFont("Arial", 10, XFontStyle.Regular)
-            Dim font_Small As New XFont("Arial", 7, XFontStyle.Italic)
-            Dim font_Filtri As New XFont("Arial", 8.5, XFontStyle.Italic)
-            Dim font_Peso As New XFont("Arial", 7, XFontStyle.Regular)
+            Dim font As New XFont("Arial", 14, XFontStyleEx.Regular)
+            Dim fontBold As New XFont("Arial", 14, XFontStyleEx.Bold)
+            Dim fontUnder As New XFont("Arial", 12, XFontStyleEx.Underline)
+            Dim font_piccolo As New XFont("Arial", 9, XFontStyleEx.Regular)
+            Dim font_Medio As New XFont("Arial", 10, XFontStyleEx.Regular)
+            Dim font_Small As New XFont("Arial", 7, XFontStyleEx.Italic)
+            Dim font_Filtri As New XFont("Arial", 8.5, XFontStyleEx.Italic)
+            Dim font_Peso As New XFont("Arial", 7, XFontStyleEx.Regular)
             ' Centre alignment with Far line alignment places text at the bottom centre of the
             ' rectangle it is drawn in. With the page rectangles used below, this puts the program
             ' name in the footer.
@@ -137,7 +137,7 @@ Partial Public Class FormStampa
             gfx.DrawImage(logoImage, 190, 20, logoImage.PixelWidth * 0.25, logoImage.PixelHeight * 0.25)
             ' Write PRINTED TIME E DATA
 
-            Dim p1 As XPen = New XPen(Color.Black)
+            Dim p1 As XPen = New XPen(XColors.Black)
 
             ' The rules at y 80 and y 140 frame the header block. Both run from x 32 to 540, and
             ' 32 is the left margin used for all rows.

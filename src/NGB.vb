@@ -8,6 +8,7 @@ Module NGB
     Private NGB_INDICE As Object
     Private REFRIG As String
     Private R6, R10 As Object
+    Private R9, PGN_indice As Object
 
     Public Sub CaratteristicheNGB(ByVal IndiceModello)
         Select Case IndiceModello

@@ -1,4 +1,56 @@
 Partial Module PST
+    Dim Altezza_circuiti_A_A_lato_2_mm
+    Dim Altezza_circuiti_evap_Lato_Refr_mm
+    Dim Altezza_circuiti_evap_Lato_aria_mm
+    Dim ArConn_m2
+    Dim Conf1_A_A
+    Dim Conf1_Evap
+    Dim Conf2_A_A
+    Dim Conf2_Evap
+    Dim Config_A_A
+    Dim Config_Evap
+    Dim Deflusso_A_A
+    Dim Deflusso_Evap
+    Dim Delta_p_evaporatore_bar
+    Dim Dp_connessione_meno_collettore_mbar
+    Dim Dp_core_lato1_mbar
+    Dim Dp_core_lato2_mbar
+    Dim Dp_demister_mbar
+    Dim Dp_imbocco_lato1_mbar
+    Dim Dp_imbocco_lato2_mbar
+    Dim Dp_imbocco_più_core_più_sbocco_lato1_mbar
+    Dim Dp_imbocco_più_core_più_sbocco_lato2_mbar
+    Dim Dp_outlet_mbar
+    Dim Dp_sbocco_lato1_mbar
+    Dim Dp_sbocco_lato2_mbar
+    Dim Dp_totale_lato2_dalla_camera_demister_alla_connessdi_uscita_mbar
+    Dim Dp_totale_lato_1_dalla_connessione_di_ingresso_alla_camera_demister_mbar
+    Dim Inletfreon_mm
+    Dim Inletfreonopen_mm
+    Dim LarghcollettoreSboccoLato1_m
+    Dim LarghcollettoreUscitaLato2_m
+    Dim Larghezza_circuiti_mm
+    Dim Lunghezza_circuiti_A_A_lato_1_mm
+    Dim Lunghezza_circuiti_aria_lato_1_mm
+    Dim NC_aria_A_A_più_in_evap
+    Dim NC_aria_A_A_out
+    Dim NC_R407c_evap
+    Dim Outletfreon_mm
+    Dim Outletfreonopen_mm
+    Dim Sup_Cond
+    Dim Tipo_Pacco As Integer
+    Dim Totale_mbar
+    Dim Totale_per_progetto_mbar
+    Dim altezza_demister_mm
+    Dim coefficiente_demister
+    Dim dp_condensatore_bar
+    Dim fcAa
+    Dim fcEvap
+    Dim inLetArManif_lato_1_m2
+    Dim inLetArManif_lato_2_m2
+    Dim larghezza_demister_mm
+    Dim velocità_demister_Nm_s
+    Dim profondità_demister_mm
 
 
     ''' <summary>

@@ -1,6 +1,7 @@
 Imports System.IO.File
 Module QSR
-    Private LAAA, ALAA, LUAA, PDAA, SPLaa, LAEV, LUEV, PDEV, NTEV, NCEV, VDEM, ALEV, CORRDF, MAGGFLOW, H, NTAA, DITE, DETE, DITAA, DETAA, R5, DETCond, NtCond, LtCond, CondA, CondB, CondC, CondD, CAPCON, SSCOND As Object
+    Private LAAA, ALAA, LUAA, PDAA, SPLaa, LAEV, LUEV, PDEV, NTEV, NCEV, VDEM, ALEV, CORRDF, MAGGFLOW, NTAA, DITE, DETE, DITAA, DETAA, R5, DETCond, NtCond, LtCond, CondA, CondB, CondC, CondD, SSCOND As Object
+    Public H, CAPCON As Object
     Private Z(23)
     Dim Trif As Boolean
     Dim NominalFlow As Object

@@ -637,18 +637,19 @@ Public Class frmCostComp
         ' Any failure, including a model name that is not a valid file name, skips only that
         ' statement. Save and Process.Start can then fail without notice.
         On Error Resume Next
+        FontResolver.Imposta()
         Dim mydoc As New PdfSharp.Pdf.PdfDocument()
         Dim page As PdfSharp.Pdf.PdfPage = mydoc.AddPage()
         ' font dei testi
-        Dim font As New PdfSharp.Drawing.XFont("Arial", 14, PdfSharp.Drawing.XFontStyle.Regular)
-        Dim fontBold As New PdfSharp.Drawing.XFont("Arial", 14, PdfSharp.Drawing.XFontStyle.Bold)
+        Dim font As New PdfSharp.Drawing.XFont("Arial", 14, PdfSharp.Drawing.XFontStyleEx.Regular)
+        Dim fontBold As New PdfSharp.Drawing.XFont("Arial", 14, PdfSharp.Drawing.XFontStyleEx.Bold)
 
-        Dim fontSottolineato As New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyle.Underline)
-        Dim fontTesto As New PdfSharp.Drawing.XFont("Arial", 9, PdfSharp.Drawing.XFontStyle.Regular)
-        Dim fontRiferimento As New PdfSharp.Drawing.XFont("Arial", 10, PdfSharp.Drawing.XFontStyle.Regular)
-        Dim fontFirma As New PdfSharp.Drawing.XFont("Arial", 7, PdfSharp.Drawing.XFontStyle.Italic)
-        Dim fontFirmaRevisione As New PdfSharp.Drawing.XFont("Arial", 8.5, PdfSharp.Drawing.XFontStyle.Italic)
-        Dim fontRiferimentoFirma As New PdfSharp.Drawing.XFont("Arial", 7, PdfSharp.Drawing.XFontStyle.Regular)
+        Dim fontSottolineato As New PdfSharp.Drawing.XFont("Arial", 12, PdfSharp.Drawing.XFontStyleEx.Underline)
+        Dim fontTesto As New PdfSharp.Drawing.XFont("Arial", 9, PdfSharp.Drawing.XFontStyleEx.Regular)
+        Dim fontRiferimento As New PdfSharp.Drawing.XFont("Arial", 10, PdfSharp.Drawing.XFontStyleEx.Regular)
+        Dim fontFirma As New PdfSharp.Drawing.XFont("Arial", 7, PdfSharp.Drawing.XFontStyleEx.Italic)
+        Dim fontFirmaRevisione As New PdfSharp.Drawing.XFont("Arial", 8.5, PdfSharp.Drawing.XFontStyleEx.Italic)
+        Dim fontRiferimentoFirma As New PdfSharp.Drawing.XFont("Arial", 7, PdfSharp.Drawing.XFontStyleEx.Regular)
 
         Dim format As New PdfSharp.Drawing.XStringFormat
         format.Alignment = PdfSharp.Drawing.XStringAlignment.Center
@@ -674,8 +675,8 @@ Public Class frmCostComp
         Dim xPDF As Integer = 1 * 32
         Dim yPDF As Integer = topMarginPDF + 100
 
-        Dim linePen As Pen = Pens.Black
-        Dim textBrush As SolidBrush = New SolidBrush(Drawing.Color.Black)
+        Dim linePen = PdfSharp.Drawing.XPens.Black
+        Dim textBrush = PdfSharp.Drawing.XBrushes.Black
 
         gfx.DrawLine(linePen, xPDF, yPDF, xPDF + 600, yPDF)
         yPDF += 25

@@ -151,9 +151,9 @@ Namespace My.Resources
             End Get
         End Property
         
-        Friend ReadOnly Property seldelio_zander() As System.Drawing.Bitmap
+        Friend ReadOnly Property seldelio_tornetor() As System.Drawing.Bitmap
             Get
-                Dim obj As Object = ResourceManager.GetObject("seldelio_zander", resourceCulture)
+                Dim obj As Object = ResourceManager.GetObject("seldelio_tornetor", resourceCulture)
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property

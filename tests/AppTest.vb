@@ -1,0 +1,10 @@
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs each test from the program's folder, where it finds its data, as the start command does.
+''' </summary>
+Public MustInherit Class AppTest
+    Protected Sub New()
+        Environment.CurrentDirectory = AppDomain.CurrentDomain.BaseDirectory
+    End Sub
+End Class
