@@ -23,8 +23,7 @@ Module Varie
     End Sub
 
     ''' <summary>
-    ''' The texts of one form of tbl_DryRating in the given language column, in ID order. The array
-    ''' keeps at least the 50 entries that the printouts and messages read, empty where the table has fewer rows.
+    ''' The texts of one form of tbl_DryRating in the given language column, in ID order.
     ''' </summary>
     Public Function LeggiTesti(ByVal form As String, ByVal lingua As String) As String()
         Dim tabella As New DataTable
@@ -36,11 +35,7 @@ Module Varie
         adapter.Fill(tabella)
         connessione.Close()
 
-        Dim testi(Math.Max(tabella.Rows.Count, 50) - 1) As String
-        For i As Integer = 0 To testi.Length - 1
-            testi(i) = If(i < tabella.Rows.Count, tabella.Rows(i).Item(0).ToString, "")
-        Next
-        Return testi
+        Return tabella.Rows.Cast(Of DataRow).Select(Function(riga) riga.Item(0).ToString).ToArray
     End Function
 
 End Module
