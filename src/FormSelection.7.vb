@@ -35,7 +35,7 @@ Partial Public Class FormSelection
     End Function
     Private Sub txtTempAirIngEssic_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtTempAirIngEssic.KeyPress
         txtTempAirIngEssic.BackColor = System.Drawing.SystemColors.Window
-        Label2.Visible = False
+        Label4.Visible = False
 
         If controlloCampiValidi() Then Label1.Visible = False
 
@@ -273,7 +273,7 @@ Partial Public Class FormSelection
             cmbModelNew.Enabled = True
             ' The new-name list is bound to the matched rows, showing NomeNuovo and keeping indice
             ' as the value.
-            cmbModelNew.DataSource = rows
+            cmbModelNew.DataSource = New DataView(tableCorr, brand, "", DataViewRowState.CurrentRows)
             cmbModelNew.DisplayMember = "NomeNuovo"
             cmbModelNew.ValueMember = "indice"
         Else
@@ -287,7 +287,7 @@ Partial Public Class FormSelection
 
 
         ' Shows "(none)" after binding so no new model name appears selected at first.
-        cmbModelNew.Text = "(none)"
+        cmbModelNew.SelectedIndex = -1 : cmbModelNew.Text = "(none)"
 
         ' Items are added in a fixed order because cmbModelNew selects cmbModel entries by index
         ' plus ModelOffset; reordering or inserting names here changes which model that mapping
@@ -657,8 +657,10 @@ Partial Public Class FormSelection
     Private Sub cmbModelNew_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cmbModelNew.SelectedIndexChanged
         ' Maps the new-name list onto cmbModel by position: with ModelOffset 3, picking the first
         ' new name (index 0) selects cmbModel item 3. This holds only while cmbModel's item order
-        ' matches the visible correspondence rows from that offset; an index past the end of
-        ' cmbModel throws here.
+        ' matches the visible correspondence rows from that offset. Binding the list selects into
+        ' the previous cmbModel items before they are refilled: no selection or an index past the
+        ' end of cmbModel is skipped.
+        If cmbModelNew.SelectedIndex < 0 Or cmbModelNew.SelectedIndex + ModelOffset >= cmbModel.Items.Count Then Return
         cmbModel.SelectedIndex = cmbModelNew.SelectedIndex + ModelOffset
     End Sub
 End Class

@@ -447,7 +447,7 @@ STAMPADATI:
         Select Case indice
             Case 4
                 Modello = "SPH 004"
-                If HERTZ50 = 1 Then MODCP = 40
+                MODCP = 40
 
                 REFRIG = "R134a"
                 CorrezionePotenzaResa = 0.965
@@ -478,7 +478,7 @@ STAMPADATI:
                 NGB_INDICE = 1
             Case 6
                 Modello = "SPH 006"
-                If HERTZ50 = 1 Then MODCP = 41
+                MODCP = 41
 
                 REFRIG = "R134a"
                 CorrezionePotenzaResa = 0.965
@@ -509,7 +509,7 @@ STAMPADATI:
                 NGB_INDICE = 1
             Case 12
                 Modello = "SPH 012"
-                If HERTZ50 = 1 Then MODCP = 42
+                MODCP = 42
 
                 If R134 = 1 Then CorrezionePotenzaResa = 0.965
                 COMP1(MODCP)
@@ -541,7 +541,7 @@ STAMPADATI:
                 NGB_INDICE = 1
             Case 18
                 Modello = "SPH 018"
-                If HERTZ50 = 1 Then MODCP = 50
+                MODCP = 50
 
                 If R134 = 1 Then CorrezionePotenzaResa = 0.9669
                 COMP1(MODCP)

@@ -64,7 +64,7 @@ Partial Module PST
         Else
 
             ' The water-cooled condenser uses TCC directly as its condensing temperature.
-            Temp_Media_Mandata_tra_Dew_e_Bubble_C = TCC
+            Temp_Media_Mandata_tra_Dew_e_Bubble_C = TCC : Temp_Bubble_mandata_compress_C = TCC
 
         End If
 

@@ -103,7 +103,7 @@ Public Module Variabili_Pubbliche
     Public Numero_Canali_Aria_A_A_lato_freddo As Integer
     Public Numero_Canali_Aria_EV As Integer
     Public Numero_Canali_Freon_EV As Integer
-    Public Numero_Riga(190) As Double
+    Public Numero_Riga(190) As Object
     Public Numero_Scambiatori As Integer
     Public PA(10) As Object
     Public PASP As Double

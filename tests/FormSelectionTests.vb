@@ -24,6 +24,8 @@ Public Class FormSelectionTests
             Assert.Equal("PST", form.optPST.Text)
             Assert.False(form.optPSH.Visible)
             Assert.Equal(4, form.cmbCondtions.Items.Count)
+            Assert.NotEmpty(form.cmbModel.Items)
+            Assert.Equal(form.cmbModel.Items.Count, form.cmbModelNew.Items.Count)
         End Using
     End Sub
 

@@ -186,11 +186,11 @@ INSERT INTO tbl_DryRating VALUES (922, 'frmCostComp', 'Label8', '*  campi non va
 
 -- MsgError
 INSERT INTO tbl_DryRating VALUES (1001, 'MsgError', '0', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
-INSERT INTO tbl_DryRating VALUES (1002, 'MsgError', '1', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
-INSERT INTO tbl_DryRating VALUES (1003, 'MsgError', '2', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
-INSERT INTO tbl_DryRating VALUES (1004, 'MsgError', '3', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
-INSERT INTO tbl_DryRating VALUES (1005, 'MsgError', '4', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
-INSERT INTO tbl_DryRating VALUES (1006, 'MsgError', '5', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
+INSERT INTO tbl_DryRating VALUES (1002, 'MsgError', '1', 'Selezionare un modello', 'Select a model', 'Bitte ein Modell auswählen', 'Sélectionnez un modèle', 'Seleccione un modelo');
+INSERT INTO tbl_DryRating VALUES (1003, 'MsgError', '2', 'Il calcolo non converge per queste condizioni', 'The calculation does not converge for these conditions', 'Die Berechnung konvergiert für diese Bedingungen nicht', 'Le calcul ne converge pas pour ces conditions', 'El cálculo no converge para estas condiciones');
+INSERT INTO tbl_DryRating VALUES (1004, 'MsgError', '3', 'Condizioni fuori dai limiti del modello', 'Conditions outside the limits of the model', 'Bedingungen außerhalb der Grenzen des Modells', 'Conditions hors des limites du modèle', 'Condiciones fuera de los límites del modelo');
+INSERT INTO tbl_DryRating VALUES (1005, 'MsgError', '4', 'Nessun modello della famiglia copre la portata richiesta', 'No model of this family covers the required flow', 'Kein Modell dieser Familie deckt den geforderten Volumenstrom', 'Aucun modèle de cette famille ne couvre le débit demandé', 'Ningún modelo de esta familia cubre el caudal requerido');
+INSERT INTO tbl_DryRating VALUES (1006, 'MsgError', '5', 'Questa famiglia non può essere calcolata: mancano i dati dei modelli', 'This family cannot be rated: its model data are missing', 'Diese Familie kann nicht berechnet werden: die Modelldaten fehlen', 'Cette famille ne peut pas être calculée : les données des modèles manquent', 'Esta familia no se puede calcular: faltan los datos de los modelos');
 INSERT INTO tbl_DryRating VALUES (1007, 'MsgError', '6', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
 INSERT INTO tbl_DryRating VALUES (1008, 'MsgError', '7', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
 INSERT INTO tbl_DryRating VALUES (1009, 'MsgError', '8', 'Errore', 'Error', 'Fehler', 'Erreur', 'Error');
