@@ -247,6 +247,7 @@ Partial Public Class FormSelection
             ' A fresh list on every click, so an earlier selection does not carry over.
             Variabili_Pubbliche.PrintingFields = New List(Of Integer)
             Dim countchk As Boolean = False
+            dataResult.EndEdit() ' keeps a check box just clicked: Mono commits it only when its edit ends
 
             For a = 2 To dataResult.ColumnCount - 1 Step 1
 

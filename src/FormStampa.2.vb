@@ -1923,9 +1923,10 @@ Partial Public Class FormStampa
 
                     ' With the .NET Framework default UseShellExecute = True, starting a file path
                     ' opens it in the program associated with .pdf. Process.Start raises an
-                    ' exception if no program is associated with that extension.
+                    ' exception if no program is associated with that extension (on Linux, when
+                    ' xdg-open finds no viewer): caught, so the file stays and the next model prints.
                     Dim psi = New System.Diagnostics.ProcessStartInfo(archDaEliminare)
-                    System.Diagnostics.Process.Start(psi)
+                    Try : System.Diagnostics.Process.Start(psi) : Catch ex As Exception : End Try
                 End If
             Else
                 ' When no file of that name exists, the document is saved and opened without
@@ -1933,7 +1934,7 @@ Partial Public Class FormStampa
                 document.Save(archDaEliminare)
 
                 Dim psi = New System.Diagnostics.ProcessStartInfo(archDaEliminare)
-                System.Diagnostics.Process.Start(psi)
+                Try : System.Diagnostics.Process.Start(psi) : Catch ex As Exception : End Try
             End If
 
             ' The printed model is removed before the question, so Count tells whether any other

@@ -1060,7 +1060,7 @@ Partial Class FormSelection
         '
         Me.pnlComandi.AllowMerge = False
         Me.pnlComandi.AutoSize = False
-        Me.pnlComandi.BackColor = System.Drawing.Color.Transparent
+        Me.pnlComandi.BackColor = System.Drawing.Color.White ' the form's colour: Mono paints a Transparent ToolStrip black
         Me.pnlComandi.Dock = System.Windows.Forms.DockStyle.None
         Me.pnlComandi.Font = New System.Drawing.Font("Segoe UI", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.pnlComandi.GripMargin = New System.Windows.Forms.Padding(0)
