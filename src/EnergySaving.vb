@@ -212,6 +212,10 @@ Public Class EnergySaving
         TemperaturaAmbienteMedia(3) = txtAverageAmbientTemperatureAutunnale.Text
         Moneta = cbUMMonetarie.SelectedItem.ToString
         CostoEnergia = txtCostoEnergia.Text
+        Label1.Text = Strings.Left(Moneta, 1) : SimboloMoneta = Label1.Text
+        GiorniLavoroStagionali(0) = txtGiorniInverno.Text : GiorniLavoroStagionali(1) = txtGiorniPrimavera.Text
+        GiorniLavoroStagionali(2) = txtGiorniEstate.Text : GiorniLavoroStagionali(3) = txtGiorniAutunno.Text
+        RigaCittàSelezionata = cmbCountry.SelectedIndex : ListaUSA = optUS.Checked
 
     End Sub
     ''' <summary>
@@ -720,6 +724,7 @@ Public Class EnergySaving
         Select Case mySheet
             Case "SPE"
                 Dim FormCostComp As New frmCostComp
+                FormCostComp.flowUM = Trim(TextBox3.Text).Split(" ")(0)
                 FormCostComp.ShowDialog()
                 Exit Sub
         End Select
@@ -758,16 +763,16 @@ Public Class EnergySaving
             optWorld.Checked = True
         End If
         cmbCountry.SelectedIndex = RigaCittàSelezionata
-        If PeriodiFunzionamento(0) = True Then chkStagioneInver.Checked = True
-        If PeriodiFunzionamento(1) = True Then chkStagionePrimav.Checked = True
-        If PeriodiFunzionamento(2) = True Then chkStagioneEstiva.Checked = True
-        If PeriodiFunzionamento(3) = True Then chkStagioneAutun.Checked = True
+        chkStagioneInver.Checked = PeriodiFunzionamento(0)
+        chkStagionePrimav.Checked = PeriodiFunzionamento(1)
+        chkStagioneEstiva.Checked = PeriodiFunzionamento(2)
+        chkStagioneAutun.Checked = PeriodiFunzionamento(3)
         txtGiorniInverno.Text = GiorniLavoroStagionali(0)
         txtGiorniPrimavera.Text = GiorniLavoroStagionali(1)
         txtGiorniEstate.Text = GiorniLavoroStagionali(2)
         txtGiorniAutunno.Text = GiorniLavoroStagionali(3)
         txtCostoEnergia.Text = CostoEnergia * 100 / 100
-
+        cbUMMonetarie.SelectedItem = Moneta
 
     End Sub
 
@@ -826,6 +831,7 @@ Public Class EnergySaving
     ''' Draws a single page; HasMorePages is never set.
     ''' </summary>
     Private Sub PrintDoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDoc.PrintPage
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72, 0.72) ' Mono pone i testi in punti: qui 1 = 1/100 di pollice come in Windows
         Dim xpos As Integer = e.MarginBounds.X
         Dim ypos As Integer = e.MarginBounds.Y
         Dim c As Integer = 0 'contatore

@@ -145,6 +145,7 @@ Public Class EnergySaving_2
         ' A failing statement is skipped, so a missing logo file or a missing row text still lets
         ' the rest of the page print.
         On Error Resume Next
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72, 0.72) ' Mono pone i testi in punti: qui 1 = 1/100 di pollice come in Windows
         Dim x As Integer = e.MarginBounds.X
         Dim y As Integer = e.MarginBounds.Y
         Dim i As Integer = 0

@@ -474,6 +474,7 @@ Public Class frmCostComp
         ' of the page still prints.
         On Error Resume Next
 
+        If Type.GetType("Mono.Runtime") IsNot Nothing Then e.Graphics.PageUnit = GraphicsUnit.Point : e.Graphics.ScaleTransform(0.72, 0.72) ' Mono pone i testi in punti: qui 1 = 1/100 di pollice come in Windows
         Dim leftMargin As Integer = e.MarginBounds.X
         Dim topMargin As Integer = e.MarginBounds.Y
 
