@@ -266,13 +266,6 @@ Partial Public Class FormSelection
                 Case "NGB"
                     CALCOLA_NGB(indice, DWPC, 0, 0)
                 Case "PST"
-                    ' The twin units (2400, 3000, 3600) have no data of their own in MODELLI_PST,
-                    ' which keeps those of the previous call: load the single unit and count two.
-                    If indice > 1800 Then
-                        MODELLI_PST(indice \ 2, TEV, MODCP, PA, PR)
-                        N_Dryer = 2
-                        Modello = "PSE" & indice & If(HERTZ50 = 1, "-50Hz", "-60Hz")
-                    End If
                     CALCOLA_PST(indice, DWPC, 0, 0, 0)
                 Case "QSR"
                     CALCOLA_QSR(indice, DWPC, TAC, WH2O, DPAC, TUSAC, 0, 0, 0)

@@ -322,7 +322,7 @@ Partial Module PST
                 Sup_Cond = 0.06
                 N_Dryer = 1
 
-            Case 1200
+            Case 1200, 2400
                 If HERTZ50 = 1 Then Modello = "PSE1200-50Hz" Else Modello = "PSE1200-60Hz"
                 Tipo_Pacco = 2
                 Tipo_Scambiatore = "HX2"
@@ -332,7 +332,8 @@ Partial Module PST
                 NPC = 60
                 Sup_Cond = 0.06
                 N_Dryer = 1
-            Case 1500
+                If indice = 2400 Then Modello = "PST 2400T" : N_Dryer = 2
+            Case 1500, 3000
                 If HERTZ50 = 1 Then Modello = "PSE1500-50Hz" Else Modello = "PSE1500-60Hz"
                 Tipo_Pacco = 1
                 Tipo_Scambiatore = "HX1"
@@ -341,7 +342,8 @@ Partial Module PST
                 NPC = 60
                 Sup_Cond = 0.06
                 N_Dryer = 1
-            Case 1800
+                If indice = 3000 Then Modello = "PST 3000T" : N_Dryer = 2
+            Case 1800, 3600
                 If HERTZ50 = 1 Then Modello = "PSE" & indice & "-50Hz" Else Modello = "PSE" & indice & "-60Hz"
                 Tipo_Pacco = 1
                 Tipo_Scambiatore = "HX1"
@@ -350,6 +352,7 @@ Partial Module PST
                 NPC = 70
                 Sup_Cond = 0.06
                 N_Dryer = 1
+                If indice = 3600 Then Modello = "PST 3600T" : N_Dryer = 2
         End Select
 
 
@@ -359,9 +362,7 @@ Partial Module PST
         If AIR = 0 Then Modello = Modello & "W"
 
 
-        ' This Select also lists 2400, 3000 and 3600, which have no Case in the first Select.
-        ' Those sizes get correction factors here, while model name, compressor and pack keep
-        ' whatever the previous call set.
+        ' The twins 2400, 3000 and 3600 share the correction factors of their single unit.
         Select Case indice
             Case 75
                 ' The two-letter prefix test covers DH, DH_US and DH_AUS together, plus any label

@@ -240,7 +240,7 @@ Partial Module PST
 
             End If
 
-            If indice = 1200 Then
+            If indice = 1200 Or indice = 2400 Then
 
                 If HERTZ50 = 1 Then
 
@@ -270,7 +270,7 @@ Partial Module PST
 
             End If
 
-            If indice = 1200 Then
+            If indice = 1200 Or indice = 2400 Then
 
                 If Pressione_mand_compress_bara >= 14 Then
 
@@ -296,7 +296,7 @@ Partial Module PST
 
             End If
 
-            If indice = 1500 Then
+            If indice = 1500 Or indice = 3000 Then
 
                 If Pressione_mand_compress_bara >= 14 Then
 
@@ -322,7 +322,7 @@ Partial Module PST
 
             End If
 
-            If indice = 1800 Then
+            If indice = 1800 Or indice = 3600 Then
 
                 If Pressione_mand_compress_bara >= 14 Then
 

@@ -60,6 +60,27 @@ Public Class ComputeTests
     End Sub
 
     <Fact>
+    Public Sub PstTwinIsRatedAsTwoSingleUnitsWhateverWasRatedBefore()
+        Using form = Apri(), utente As New ResultGridTests.Utente
+            form.optPST.Checked = True
+            Calcola(form, "200", "PST 2400T")
+            Dim gemello = Portate(form)(0)
+            For Each singolo In {"PST 1800", "PST 1200"}
+                Pulisci(form)
+                Calcola(form, "200", singolo)
+                Pulisci(form)
+                Calcola(form, "200", "PST 2400T")
+                Assert.Equal("PST 2400T", form.dataResult.Columns(2).HeaderText)
+                Assert.Equal(gemello, Portate(form)(0))
+            Next
+            Pulisci(form)
+            Calcola(form, "200", "PST 1200")
+            Assert.Equal(CDbl(gemello) / 2, CDbl(Portate(form)(0)), 1)
+            Assert.Empty(utente.Messaggi)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ManualSphIsRatedByItsOwnModule()
         Using form = Apri()
             form.optR134a.Checked = True

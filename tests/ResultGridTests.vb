@@ -32,7 +32,7 @@ Public Class ResultGridTests
     ''' Plays the user at the dialogs the toolbar opens: prints from FormStampa (with a second
     ''' language if given), answers Yes or OK to every message and keeps the messages' texts.
     ''' </summary>
-    Private Class Utente
+    Friend Class Utente
         Implements IDisposable
         Private WithEvents Orologio As New Timer With {.Interval = 100, .Enabled = True}
         Private ReadOnly SecondaLingua As String

@@ -316,9 +316,9 @@ INSERT INTO tbl_corrispondenza_modelli VALUES (54, 'PST', 'acqua', '50', 'R513A'
 INSERT INTO tbl_corrispondenza_modelli VALUES (55, 'PST', 'acqua', '50', 'R513A', 'PSE1200-50HzW', NULL, 0, 0, NULL, 1200, 1, NULL, 0, 'PST 1200');
 INSERT INTO tbl_corrispondenza_modelli VALUES (56, 'PST', 'acqua', '50', 'R513A', 'PSE1500-50HzW', NULL, 0, 0, NULL, 1500, 1, NULL, 0, 'PST 1500');
 INSERT INTO tbl_corrispondenza_modelli VALUES (57, 'PST', 'acqua', '50', 'R513A', 'PSE1800-50HzW', NULL, 0, 0, NULL, 1800, 1, NULL, 0, 'PST 1800');
-INSERT INTO tbl_corrispondenza_modelli VALUES (58, 'PST', 'acqua', '50', 'R513A', 'PST 2400T', NULL, 0, 0, NULL, 2400, 1, NULL, 0, 'PST 2400T');
-INSERT INTO tbl_corrispondenza_modelli VALUES (59, 'PST', 'acqua', '50', 'R513A', 'PST 3000T', NULL, 0, 0, NULL, 3000, 1, NULL, 0, 'PST 3000T');
-INSERT INTO tbl_corrispondenza_modelli VALUES (60, 'PST', 'acqua', '50', 'R513A', 'PST 3600T', NULL, 0, 0, NULL, 3600, 1, NULL, 0, 'PST 3600T');
+INSERT INTO tbl_corrispondenza_modelli VALUES (58, 'PST', 'acqua', '50', 'R513A', 'PST 2400TW', NULL, 0, 0, NULL, 2400, 1, NULL, 0, 'PST 2400T');
+INSERT INTO tbl_corrispondenza_modelli VALUES (59, 'PST', 'acqua', '50', 'R513A', 'PST 3000TW', NULL, 0, 0, NULL, 3000, 1, NULL, 0, 'PST 3000T');
+INSERT INTO tbl_corrispondenza_modelli VALUES (60, 'PST', 'acqua', '50', 'R513A', 'PST 3600TW', NULL, 0, 0, NULL, 3600, 1, NULL, 0, 'PST 3600T');
 INSERT INTO tbl_corrispondenza_modelli VALUES (61, 'PST', 'aria', '60', 'R513A', 'PSE120-60Hz', NULL, 0, 0, NULL, 120, 1, NULL, 0, 'PST 130');
 INSERT INTO tbl_corrispondenza_modelli VALUES (62, 'PST', 'aria', '60', 'R513A', 'PSE140-60Hz', NULL, 0, 0, NULL, 140, 1, NULL, 0, 'PST 150');
 INSERT INTO tbl_corrispondenza_modelli VALUES (63, 'PST', 'aria', '60', 'R513A', 'PSE180-60Hz', NULL, 0, 0, NULL, 180, 1, NULL, 0, 'PST 175');
