@@ -74,7 +74,7 @@ Public Class FormESHelp
     ''' </summary>
     Private Sub TraduciForm()
         Try
-            Dim cn As New OleDb.OleDbConnection
+            Using cn As New OleDb.OleDbConnection
 
             cn.ConnectionString = My.Settings.DryRatingConnectionString1
 
@@ -93,6 +93,7 @@ Public Class FormESHelp
             ' Only the first row by ID is read, and it is assumed to be the exit button's caption.
             ' NomeControllo is not checked.
             btnExit.Text = tablestd.Rows(0).Item(1).ToString
+            End Using
 
         Catch ex As Exception
 

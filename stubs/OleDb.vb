@@ -9,6 +9,7 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.OleDb
 
     Public Class OleDbConnection
+        Implements IDisposable
         Private _sqlite As SqliteConnection
 
         Public Property ConnectionString As String
@@ -26,6 +27,10 @@ Namespace Global.System.Data.OleDb
 
         Public Sub Close()
             If _sqlite IsNot Nothing Then _sqlite.Close()
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            If _sqlite IsNot Nothing Then _sqlite.Dispose()
         End Sub
 
         ''' <summary>The SQLite file of the database named in Data Source, built from its script if needed.</summary>
