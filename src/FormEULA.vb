@@ -32,7 +32,7 @@ Public Class FormEULA
         ' If the file is missing, the box stays empty.
         If System.IO.File.Exists(My.Application.Info.DirectoryPath & nomefiledisclaimer) = True Then
 
-            Dim Reader As New StreamReader((My.Application.Info.DirectoryPath & nomefiledisclaimer), System.Text.Encoding.ASCII)
+            Dim Reader As New StreamReader((My.Application.Info.DirectoryPath & nomefiledisclaimer), System.Text.Encoding.Default)
             Dim parola As String = Reader.ReadToEnd()
             ' Replaces every occurrence of "DITTA", including inside longer words.
             parola = parola.Replace("DITTA", Variabili_Pubbliche.DITTA)
@@ -48,7 +48,7 @@ Public Class FormEULA
 
         Try
 
-            Dim dbConnection = New OleDbConnection
+            Using dbConnection As New OleDbConnection
             dbConnection.ConnectionString = My.Settings.DryRatingConnectionString1
             dbConnection.Open()
 
@@ -67,6 +67,7 @@ Public Class FormEULA
             ' Takes the first row by ID as the button caption; if no row or column exists, the
             ' exception is swallowed and "Uscita" stays.
             btnExit.Text = dbTable.Rows(0).Item(1).ToString
+            End Using
 
 
         Catch FileNotFound As Exception
