@@ -40,7 +40,7 @@ Public Class FormMain
             Me.Close()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
 
@@ -62,9 +62,8 @@ Public Class FormMain
         Me.Text = programma
         txtCust.Text = CLIENTE
         txtRef.Text = RIFERIMENTO
-        ' This runs after TraduciForm, which replaces LblRevision.Text with the database text, so
-        ' the revision number is appended to the translated label.
-        LblRevision.Text = LblRevision.Text & revisione
+        ' TraduciForm replaces LblRevision.Text with the database text and appends the revision
+        ' number to the translated label.
 
         Dim ver As System.Version
 
@@ -342,10 +341,10 @@ Public Class FormMain
 
         ' Any failure here, such as a missing database, a missing column or too few rows, is
         ' ignored and keeps whatever texts were already set.
+        Dim connection As New OleDbConnection
         Try
 
             'LANGUAGE SELECT
-            Dim connection As New OleDbConnection
             connection.ConnectionString = My.Settings.DryRatingConnectionString1
 
             connection.Open()
@@ -368,7 +367,7 @@ Public Class FormMain
             ' and revision texts, in that order.
             cmdEntra.Text = dt.Rows(0).Item(1).ToString
             cmdExit.Text = dt.Rows(1).Item(1).ToString
-            LblRevision.Text = dt.Rows(2).Item(1).ToString
+            LblRevision.Text = dt.Rows(2).Item(1).ToString & revisione
 
             'PRINT PAGE
             Dim connection2 As New OleDbConnection
@@ -392,6 +391,8 @@ Public Class FormMain
 
         Catch ex As Exception
 
+        Finally
+            connection.Close()
         End Try
 
 

@@ -23,6 +23,7 @@ Public Class FormMainTests
             form.CmdGranBretagna.PerformClick()
             Assert.Equal("Enter", form.cmdEntra.Text)
             Assert.Equal("Customer", form.lblCliente.Text)
+            Assert.Equal("Revision: 17.3", form.LblRevision.Text)
             form.txtCust.Text = "ACME"
             form.txtRef.Text = "Offer 12"
             form.cmdEntra.PerformClick()
