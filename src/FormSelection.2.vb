@@ -142,9 +142,9 @@ Partial Public Class FormSelection
 
         ' Any failure here, such as the connection or a missing row, is swallowed and leaves the
         ' grid without columns.
+        Dim cnn As OleDb.OleDbConnection
+        cnn = New OleDb.OleDbConnection
         Try
-            Dim cnn As OleDb.OleDbConnection
-            cnn = New OleDb.OleDbConnection
             cnn.ConnectionString = My.Settings.DryRatingConnectionString1
             cnn.Open()
 
@@ -168,6 +168,8 @@ Partial Public Class FormSelection
 
         Catch ex As Exception
 
+        Finally
+            cnn.Dispose()
         End Try
 
 
