@@ -218,10 +218,9 @@ Partial Public Class FormSelection
         Dim dt As New DataTable
         Dim stringa As String
         Dim sqlSTRING As String
-        ' Any load error is swallowed and dt stays empty, so the first dt.Rows index below throws
-        ' instead.
+        ' Any load error is passed on to the caller with its original cause.
         Try
-            Dim mycon As New OleDb.OleDbConnection
+            Using mycon As New OleDb.OleDbConnection
             mycon.ConnectionString = My.Settings.DryRatingConnectionString1
             mycon.Open()
             ' The language name is used as a column identifier, so a closing bracket is doubled to
@@ -230,8 +229,10 @@ Partial Public Class FormSelection
             Dim daTa As New OleDb.OleDbDataAdapter(sqlSTRING, mycon)
             daTa.Fill(dt)
             mycon.Close()
+            End Using
 
         Catch ex As Exception
+            Throw
         End Try
 
         TipoGriglia = 1
