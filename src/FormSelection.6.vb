@@ -192,16 +192,17 @@ Partial Public Class FormSelection
             End If
             dataResult.Rows.Item(24).Cells.Item(dataResult.Columns.Count - 1).Value = Variabili_Pubbliche.ESSICCATORE_SELEZIONATO.Alimentazione
 
-            ' Points become commas before CDbl, which parses with the current culture. Empty or
+            ' Points become the current culture's decimal separator before CDbl, which parses with
+            ' the current culture. Empty or
             ' non-numeric text throws here, and nothing in this method catches it. The same text
             ' is read for every column.
-            dataResult.Rows.Item(25).Cells.Item(dataResult.Columns.Count - 1).Value = Format(CDbl(txtTempAsp.Text.Replace(".", ",")), "0.00")
+            dataResult.Rows.Item(25).Cells.Item(dataResult.Columns.Count - 1).Value = Format(CDbl(txtTempAsp.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)), "0.00")
 
 
-            dataResult.Rows.Item(26).Cells.Item(dataResult.Columns.Count - 1).Value = Format(CDbl(txtPressAsp.Text.Replace(".", ",")), "0.00")
+            dataResult.Rows.Item(26).Cells.Item(dataResult.Columns.Count - 1).Value = Format(CDbl(txtPressAsp.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)), "0.00")
 
 
-            dataResult.Rows.Item(27).Cells.Item(dataResult.Columns.Count - 1).Value = Format(CDbl(txtUMREL.Text.Replace(".", ",")), "0.00")
+            dataResult.Rows.Item(27).Cells.Item(dataResult.Columns.Count - 1).Value = Format(CDbl(txtUMREL.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)), "0.00")
 
             Dim Funzionamento As Boolean = False
 
@@ -239,8 +240,8 @@ Partial Public Class FormSelection
 #Region "pdf"
     Private Sub tsbnPDF_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbnPDF.Click
 
-        ' Any exception, including one raised inside the print form, ends the handler without a
-        ' message.
+        ' Any exception, including one raised inside the print form, ends the handler with an
+        ' error message.
         Try
 
 
@@ -271,7 +272,7 @@ Partial Public Class FormSelection
             Dim oFormStamp As New FormStampa
             oFormStamp.ShowDialog()
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message, "", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
 

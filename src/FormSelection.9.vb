@@ -169,16 +169,16 @@ Partial Public Class FormSelection
     ''' controlloCampiValidi looks for and its star; a valid field loses both, as on a key press.
     ''' </summary>
     Private Sub SegnaCampo(ByVal campo As TextBox, ByVal stella As Label)
-        Dim errato As Boolean = campo.Text = "" OrElse Not IsNumeric(campo.Text.Replace(".", ","))
+        Dim errato As Boolean = campo.Text = "" OrElse Not IsNumeric(campo.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
         If errato Then campo.BackColor = Color.FromArgb(255, 221, 221) Else campo.BackColor = SystemColors.Window
         stella.Visible = errato
     End Sub
 
     ''' <summary>
-    ''' The numbers are read with a decimal comma, as GeneraOutputAutomatico reads them.
+    ''' A point is read as the current culture's decimal separator, as the result grid reads it.
     ''' </summary>
     Private Function Valore(ByVal campo As TextBox) As Double
-        Return CDbl(campo.Text.Replace(".", ","))
+        Return CDbl(campo.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
     End Function
 
     Private Function InCelsius(ByVal valore As Double, ByVal unita As Integer) As Double
