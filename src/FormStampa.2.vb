@@ -24,6 +24,7 @@ Partial Public Class FormStampa
         ' The loop runs once per model. It repeats only through Continue Do, after the user agrees
         ' to print the next queued model.
         Do
+            FilterTrovato = False
             Dim ConnFiltri As New OleDbConnection
 
             ' The connection string comes from the application settings. If Open fails, it throws
