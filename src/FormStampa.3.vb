@@ -22,6 +22,7 @@ Partial Public Class FormStampa
             ConnessioneConDb.ConnectionString = My.Settings.DryRatingConnectionString1
             ' stringa di connessione
             ConnessioneConDb.Open()
+            Try
 
 
             Tab = New DataTable
@@ -34,7 +35,9 @@ Partial Public Class FormStampa
             ' in that language.
             myAdapter = New OleDbDataAdapter(mySelectQuery, ConnessioneConDb)
             myAdapter.Fill(Tab)
+            Finally
             ConnessioneConDb.Close()
+            End Try
             ' Rows are read by position, so at least six rows for this form must come back in this
             ' order. With fewer rows the exception is swallowed, and the remaining captions and
             ' messages stay unchanged.
