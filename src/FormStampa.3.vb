@@ -3,9 +3,11 @@ Partial Public Class FormStampa
     Inherits System.Windows.Forms.Form
 
     Private Sub optITA_CheckedChanged(sender As Object, e As EventArgs) Handles optITA.CheckedChanged
-        Variabili_Pubbliche.language_2_option = "i"
+        If optITA.Checked Then
+            Variabili_Pubbliche.language_2_option = "i"
 
-        Varie.RecuperaRigheDiStampaLangChoice(Variabili_Pubbliche.language_2_option)
+            Varie.RecuperaRigheDiStampaLangChoice(Variabili_Pubbliche.language_2_option)
+        End If
     End Sub 'Apertura file di stampa in italiano 
     Private Sub TraduciForm()
 

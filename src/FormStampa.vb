@@ -235,14 +235,14 @@ Partial Public Class FormStampa
 
 
             ' The print rows are loaded again on each click, before creaPDF runs. If either step
-            ' throws, the click ends with no message, and creaPDF is not reached when loading the
+            ' throws, the error message is shown, and creaPDF is not reached when loading the
             ' rows fails.
             Varie.RecuperaRigheDiStampa()
 
             creaPDF()
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
        
     End Sub
@@ -368,23 +368,28 @@ Partial Public Class FormStampa
 
  
     ''' <summary>
-    ''' This handler does not test Checked, so it also runs when optD is being unchecked.
-    ''' language_2_option ends up holding whichever of the D, E or F handlers ran last. The print
-    ''' rows are reloaded on every run.
+    ''' This handler acts only when optD becomes checked; it then sets language_2_option and
+    ''' reloads the print rows.
     ''' </summary>
     Private Sub optD_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optD.CheckedChanged
-        language_2_option = "D"
-        Varie.RecuperaRigheDiStampaLangChoice(language_2_option)
+        If optD.Checked Then
+            language_2_option = "D"
+            Varie.RecuperaRigheDiStampaLangChoice(language_2_option)
+        End If
     End Sub
 
     Private Sub optE_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optE.CheckedChanged
-        language_2_option = "E"
-        Varie.RecuperaRigheDiStampaLangChoice(language_2_option)
+        If optE.Checked Then
+            language_2_option = "E"
+            Varie.RecuperaRigheDiStampaLangChoice(language_2_option)
+        End If
     End Sub
 
     Private Sub optF_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles optF.CheckedChanged
-        language_2_option = "F"
-        Varie.RecuperaRigheDiStampaLangChoice(language_2_option)
+        If optF.Checked Then
+            language_2_option = "F"
+            Varie.RecuperaRigheDiStampaLangChoice(language_2_option)
+        End If
     End Sub
 
 
