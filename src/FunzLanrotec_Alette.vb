@@ -199,7 +199,7 @@ Module FunzLanrotec_Alette
         ' LarghcollettoreSboccoLato1_m by Largh. The second is coefficiente_demister times
         ' SPLssDem times the dynamic pressure at the demister face AletezzaDem by LarghDem.
         DeltaPDemister = ((Flow / Nscamb * 1.293 / inLetArManifLato2 / 3600) ^ 2 / (2 * rho)) * (1 - (inLetArManifLato2 / (LarghcollettoreSboccoLato1_m * Largh)) ^ 2) / 100 _
-                + coefficiente_demister * SPLssDem * (Flow / Nscamb * 1.293 / (AletezzaDem * LarghDem) / 3600) ^ 2 / (2 * rho)
+                + coefficiente_demister * SPLssDem * (Flow / Nscamb * 1.293 / (AletezzaDem * LarghDem) / 3600) ^ 2 / (2 * rho) / 100
     End Function
 
     Function DeltaPoutLet(ByVal np, ByVal ArConn_m2, ByVal LarghcollettoreUscitaLato2_m, ByVal Altezza2, ByVal Flow, ByVal Temp, ByVal Pressione, ByVal Nscamb)
@@ -286,7 +286,11 @@ Module FunzLanrotec_Alette
         ElseIf conF2 = "OSF" Then
             AREA2 = (Tk2 - Tk2i) * (Th - Tk2i)
             OVEL2 = 4 * AREA2 / (2 * (Tk2 - Tk2i) + 2 * (Th - Tk2i))
-            HOVEL2 = AREA2 * LUNGH2 / Tk2 * (np + 1)
+            If Deflusso = "C" Then
+                HOVEL2 = AREA2 * Largh / Tk2 * (np + 1)
+            Else
+                HOVEL2 = AREA2 * LUNGH2 / Tk2 * (np + 1)
+            End If
         Else
             MsgBox("scegliere come configurazione o OSF o RLF!")
         End If
@@ -389,7 +393,7 @@ Module FunzLanrotec_Alette
                     MsgBox("scegliere come configurazione o OSF o RLF!")
                 End If
             Case Else
-                MsgBox("Scegliere tra le configurazioni: (Chr(13))  air2-refr1 (Chr(13)) air1-refr2 (Chr(13)) ainlet1-aoutlet2 (Chr(13)) ainlet2-aoutlet1!")
+                MsgBox("Scegliere tra le configurazioni:" & vbCr & " air2-refr1" & vbCr & " air1-refr2" & vbCr & " ainlet1-aoutlet2" & vbCr & " ainlet2-aoutlet1!")
         End Select
 
         'coefficienti di scambio
@@ -605,8 +609,8 @@ Module FunzLanrotec_Alette
                 End If
                 HB = HB * fcAa
                 If conF1 = "RLF" Then
-                    ' This layout subtracts a fixed 5 instead of Sottoraffred.
-                    TBubbleSott = TBubblecond - 5
+                    ' Subcooling lowers the condenser liquid temperature before its enthalpy is taken.
+                    TBubbleSott = TBubblecond - Sottoraffred
                     hLiqCond = Entalpia_Liquido_R407C(TBubbleSott)
                     hLatEvap = Calore_Latente_R407C(TMidevap)
                     hLiqEvap = Entalpia_Liquido_R407C(TBubbleevap)
@@ -617,7 +621,7 @@ Module FunzLanrotec_Alette
                     MsgBox("Per l'evaporatore scegliere la configurazione RLF!")
                 End If
             Case Else
-                MsgBox("Scegliere tra le configurazioni: (Chr(13))  air2-refr1 (Chr(13)) air1-refr2 (Chr(13)) ainlet1-aoutlet2 (Chr(13)) ainlet2-aoutlet1!")
+                MsgBox("Scegliere tra le configurazioni:" & vbCr & " air2-refr1" & vbCr & " air1-refr2" & vbCr & " ainlet1-aoutlet2" & vbCr & " ainlet2-aoutlet1!")
         End Select
 
         'efficienza delle alette
