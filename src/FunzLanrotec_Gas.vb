@@ -274,7 +274,7 @@ Module FunzLanrotec_Gas
         Dim Cp1, Cp2, P1, P2, Cp1Temp As Double
         ' Select Case takes the first match, so the exact-pressure cases must stay ahead of the
         ' ranges. Otherwise a pressure equal to a row boundary would fall into the range that ends
-        ' there. Values below 0 or above 219 match no case, leaving ColonnaMin at 0.
+        ' there. Values below 0 or above 219 extrapolate from the nearest pair of rows.
         Select Case Pressione
             Case Cp(1, 1)
                 ColonnaMin = 1
@@ -295,7 +295,7 @@ Module FunzLanrotec_Gas
                 ColonnaMin = 6
                 Cp1Temp = P1
             Case Cp(7, 1)
-                ColonnaMin = 7
+                ColonnaMin = 6
                 Cp1Temp = P1
             Case Cp(1, 1) To Cp(2, 1)
                 ColonnaMin = 1
@@ -315,8 +315,13 @@ Module FunzLanrotec_Gas
             Case Cp(6, 1) To Cp(7, 1)
                 ColonnaMin = 6
                 Cp1Temp = P2
+            Case Is < Cp(1, 1)
+                ColonnaMin = 1
+            Case Else
+                ColonnaMin = 6
         End Select
 
+        If Temperatura > 200 Then Temperatura = 200
         If Temperatura > 200 And Cp1Temp = P1 Then
             Dim Temperatura1 As Double = 200
         Else
