@@ -47,7 +47,7 @@ Module FunzLanrotec_Refrigerante
         Dim logaritmo
         If (GAS = "R513A") Then
             logaritmo = Math.Log(P) / Math.Log(10)
-            T_SaturazioneR134a = 17.599 * logaritmo ^ 2 + 48.824 * logaritmo - 29.701
+            T_SaturazioneR134a = 17.959 * logaritmo ^ 2 + 48.824 * logaritmo - 29.701
 
         Else
             logaritmo = Math.Log(P) / Math.Log(10)
