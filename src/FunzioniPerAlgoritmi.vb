@@ -276,7 +276,7 @@ Module FunzioniPerAlgoritmi
                 PA(5) = -0.4695431
                 PA(6) = 2.15736041
                 PA(7) = -0.0172588
-                PA(8) = -0.0634518
+                PA(8) = -0.00634518
                 PA(9) = 5.076E-05
             Case 9
                 COMPRESSORE = "MANEUROP MT 320 HWW"
@@ -1022,6 +1022,7 @@ Module FunzioniPerAlgoritmi
                 PA(6) = 4.133858267
                 PA(7) = -0.05511811
                 PA(8) = -0.023622047
+                PA(9) = 0.0003149606
 
             Case 54
                 COMPRESSORE = "COPELAND D4SA2000"
@@ -1227,7 +1228,7 @@ Module FunzioniPerAlgoritmi
                 PR(3) = 15.70993062
                 PR(4) = -107.943409
                 PR(5) = -0.447333044
-                PR(6) = -0.109507806
+                PR(6) = -5.6137793
                 PR(7) = -0.109507806
                 PR(8) = -0.02326431
                 PR(9) = -0.000453816
