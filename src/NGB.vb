@@ -43,11 +43,11 @@ Module NGB
         Dim T_pippa_aletta, REYF, SFE, R4E, VTEE, RDEV As Double
 
         TEV = 0
-        NGB_INDICE = 0
 
         ' With PGN_indice 1 no model is loaded, and the geometry fields keep values from an
         ' earlier load.
         If PGN_indice = 0 Then
+            NGB_INDICE = 0
             MODELLI_NGB(indice, TEV, MODCP, PA, PR)
         End If
 
@@ -234,7 +234,7 @@ STARTGR:
                     If DESH = 10 Then DESH = 1
                     T_Ingr_Evap = T_Ingr_Dryer - DESH
                 Else
-                    If (T_Ingr_Evap - DWPC) / (T_Ingr_Dryer - T_Uscita_Dryer) > 0.999 And (T_Ingr_Evap - DWPC) / (T_Ingr_Dryer - T_Uscita_Dryer) < 0.0001 Then
+                    If (T_Ingr_Evap - DWPC) / (T_Ingr_Dryer - T_Uscita_Dryer) > 0.999 And (T_Ingr_Evap - DWPC) / (T_Ingr_Dryer - T_Uscita_Dryer) < 1.001 Then
                         TMRC = QAA / (T_Ingr_Evap - DWPC)
                     Else
                         ' TMRC is QAA over the log-mean difference of the two air streams. With
@@ -244,7 +244,7 @@ STARTGR:
                     End If
 
                     T_film = (T_Ingr_Dryer + T_Ingr_Evap) / 2
-                    SFC = ((((((R7 * 122) / 10000) * (2 - (0.312 * (T_Ingr_Dryer - T_Ingr_Evap)) / (UIDH - UASPH))) * (0.209 + (1.84 * (T_film) / 10000) - (2.25 * ((RDA) ^ 2) / 10000000))) * (((4 * Flow) / (PHI * NTAA * ((DITAA) ^ 2))) ^ (0.8))) / ((DITAA) ^ 0.35))
+                    SFC = ((((((R7 * 122) / 10000) * (2 - (0.312 * (T_Ingr_Dryer - T_Ingr_Evap)) / (UIDH - UASPH))) * (0.209 + (1.84 * (T_film) / 10000) - (2.25 * ((T_film) ^ 2) / 10000000))) * (((4 * Flow) / (PHI * NTAA * ((DITAA) ^ 2))) ^ (0.8))) / ((DITAA) ^ 0.35))
 
                     T_pippa_diffusore = (DWPC + T_Uscita_Dryer) / 2
                     VTIC = ((((((R7 * 122) / 10000) * (0.209 + (1.84 * (T_pippa_diffusore) / 10000) - (2.25 * ((T_pippa_diffusore) ^ 2) / 10000000))) * ((Flow / AAC1) ^ 0.8)) / (DIC ^ 0.35)))
