@@ -39,10 +39,9 @@ Partial Module PST
 
         'calcolo della potenza termica scambiata tra aria e refrigerante in evap e cond
         Q_evaporatore_kcal_h = Portata_Aria_Nm3_h * (Entalpia_Aria_ingresso_evaporatore_kcal_Nm3 - Entalpia_Aria_uscita_evaporatore_kcal_Nm3)
-        ' This reads Pot_ass_compress_Calcolata_kW as it stands on entry, because it is only
-        ' reassigned further down. The condenser load therefore carries the compressor power from
-        ' the previous call. The factor 1000*3600/4186.8 = 859.85 turns kW into kcal/h, so 2 kW
-        ' adds about 1720 kcal/h.
+        ' This first value reads Pot_ass_compress_Calcolata_kW as it stands on entry. It is
+        ' recomputed below, once the compressor power for this call is known. The factor
+        ' 1000*3600/4186.8 = 859.85 turns kW into kcal/h, so 2 kW adds about 1720 kcal/h.
         Q_condensatore_kcal_h = Q_evaporatore_kcal_h + Pot_ass_compress_Calcolata_kW * 1000 * 3600 / 4186.8
 
         ' Both temperatures come from the same pressure, so Dew equals Bubble here and the mean
@@ -84,6 +83,7 @@ Partial Module PST
         Config_A_A, Larghezza_circuiti_mm / 1000, Lunghezza_circuiti_A_A_lato_1_mm / 1000, Altezza_circuiti_A_A_lato_2_mm / 1000, 0, 0, 0, 0, _
         Portata_Aria_Nm3_h, Temperatura_Aria_ingresso_dryer_C, Temperatura_Aria_ingresso_evaporatore_C, Temperatura_Aria_scarico_condensa_C, _
         Temperatura_Aria_uscita_dryer_C, Pressione_Aria_ingresso_dryer_bar_g, 0, 0, 0, 0, Numero_Scambiatori, Deflusso_A_A, Surriscaldamento_C, fcAa, fcEvap)
+        Altezza_circuiti_evap_Lato_aria_mm = Lunghezza_circuiti_aria_lato_1_mm - Lunghezza_circuiti_A_A_lato_1_mm
         ' Lengths go from mm to m, and the evaporator duty from kcal/h to kW. For example, 10000
         ' kcal/h becomes 11.63 kW.
         Epsilon_Evaporatore_disponibile_kcal_h_C = Coeff_corr_CEvap_disp * CEpsilon(NC_aria_A_A_più_in_evap, 0.0001, Conf1_Evap, Conf2_Evap, Config_Evap, _
@@ -101,6 +101,7 @@ Partial Module PST
         'CALCOLO RESA FRIGORIFERA E POT ASSORBITA E POTENZA CONDENSATORE
         Resa_frig_compress_Calcolata_kW = ComprPResa(COMPRESSORE, Temp_media_aspiraz_tra_Dew_e_Bubble_C, Temp_Media_Mandata_tra_Dew_e_Bubble_C)
         Pot_ass_compress_Calcolata_kW = ComprPAss(COMPRESSORE, Temp_media_aspiraz_tra_Dew_e_Bubble_C, Temp_Media_Mandata_tra_Dew_e_Bubble_C)
+        Q_condensatore_kcal_h = Q_evaporatore_kcal_h + Pot_ass_compress_Calcolata_kW * 1000 * 3600 / 4186.8
 
         If AIR = 1 Then
 
@@ -286,7 +287,7 @@ Partial Module PST
 
                 Else
 
-                    m = (2368 - 900) / (14 - 11)
+                    m = (2373 - 900) / (14 - 11)
                     BETA_teorico_cal_h_x_K = m * (Pressione_mand_compress_bara - 11) + 900
                     coeff_BETA_teorico = 1
                     fatt_corr_cond = 0.75
@@ -414,8 +415,8 @@ Partial Module PST
         Totale_per_progetto_mbar = Dp_imbocco_lato1_mbar + Dp_core_lato1_mbar + Dp_sbocco_lato1_mbar + Dp_demister_mbar + Dp_imbocco_lato2_mbar + Dp_core_lato2_mbar + Dp_sbocco_lato2_mbar + Dp_outlet_mbar
 
 
-        ' This is assigned after CEpsilon has already read Altezza_circuiti_evap_Lato_aria_mm. The
-        ' evaporator epsilon in this call therefore uses the value held on entry.
+        ' This repeats the assignment made before the evaporator CEpsilon call, with the same
+        ' inputs, so the value does not change here.
         Altezza_circuiti_evap_Lato_aria_mm = Lunghezza_circuiti_aria_lato_1_mm - Lunghezza_circuiti_A_A_lato_1_mm
         ' Each ratio is needed over available, so above 1 means the exchanger falls short. Zero
         ' denominators give Infinity or NaN rather than an error.
