@@ -36,7 +36,7 @@ Module NGB
     End Sub
 
 
-    Public Sub CALCOLA_NGB(ByVal indice, ByVal DWPC, ByVal Dp_alta, ByVal Cond_alta)
+    Public Sub CALCOLA_NGB(ByVal indice, ByVal DWPC, ByRef Dp_alta, ByRef Cond_alta)
         Dim DCC, DGETT, AAE, De, AAC1, Vam, DIC As Double
         Dim uscito, DRC, MO, uscita, UASPH As Double
         Dim DESH, TMRC, T_film, SFC, T_pippa_diffusore, VTIC, R4A, VTEC, RDA As Double

@@ -320,7 +320,7 @@ Partial Module PST
 
 
 
-    Public Sub CALCOLA_PST(ByVal indice, ByVal DWPC, ByVal Dp_alta, ByVal Cond_alta, ByVal Dp_acqua)
+    Public Sub CALCOLA_PST(ByVal indice, ByVal DWPC, ByRef Dp_alta, ByVal Cond_alta, ByVal Dp_acqua)
 
         Dim P() As Object, Q() As Object
 
