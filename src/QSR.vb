@@ -39,7 +39,7 @@ Module QSR
                 AttacchiAcqua = "1 1/2" & Chr(34) & " BSP-F"
         End Select
     End Sub
-    Sub CALCOLA_QSR(ByVal indice As Object, ByVal DWPC As Object, ByVal TAC As Object, ByVal WH2O As Object, ByVal DPAC As Object, ByVal TUSAC As Object, ByVal Dp_alta As Object, ByVal Cond_alta As Object, ByVal Dp_acqua As Object)
+    Sub CALCOLA_QSR(ByVal indice As Object, ByVal DWPC As Object, ByVal TAC As Object, ByVal WH2O As Object, ByVal DPAC As Object, ByVal TUSAC As Object, ByRef Dp_alta As Object, ByRef Cond_alta As Object, ByVal Dp_acqua As Object)
         Dim H0, HASP, HID, HUE, M, L, NM, NU, SR, Dp1, DpAril, Dp2, DpFTP, DpAcc, A, I2, TT, HX, TrifH, LMTD, CORRDF, beta, T_CAC_AS_1, R1, UC, R4, R2, UE, SAT_EV, T_mediaEV, QEVLM, SPLaa, PCOND, flowmaxassoluta, flowmaxload, DavivBon, FasAcc, fasacc2 As Double
         Dim Ill As Integer
         ' MODELLI_QSR must run first, because every area below depends on the geometry it loads.
@@ -318,7 +318,7 @@ Cacc18:
 
             ' The case is rejected when the water-side drop exceeds 100, or when the outlet water
             ' is not warmer than the inlet.
-            If DPAC > 100 Or TUSAC <= TAC Then
+            If Variabili_Pubbliche.DPAC > 100 Or Variabili_Pubbliche.TUSAC <= Variabili_Pubbliche.TAC Then
                 Dp_acqua = 1
                 DatiCoerenti = False
             End If
