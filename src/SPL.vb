@@ -1511,7 +1511,7 @@ Module SPL
                     CorrezionePotenzaAssorbita = 0.79
                     CorrezionePortata = 0.9965
 
-                    CorrezionePerditeDiCarico = 0.903
+                    CorrezionePerditeDiCarico = 0.3268
                 Else
                     CorrezionePerditeDiCarico = 1
                     If SCELTA_INIZIALE = "CAGI" Then
@@ -1519,7 +1519,7 @@ Module SPL
                         CorrezionePotenzaAssorbita = 0.79
                         CorrezionePortata = 0.9965
 
-                        CorrezionePerditeDiCarico = 0.903
+                        CorrezionePerditeDiCarico = 0.3268
                     Else
                         CorrezionePotenzaResa = 1
                         CorrezionePotenzaAssorbita = 0.79

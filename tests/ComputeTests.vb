@@ -29,12 +29,16 @@ Public Class ComputeTests
 
     <Fact>
     Public Sub ManualSplRatesTheChosenModelAndFollowsTheInputs()
-        Using form = Apri()
+        Using form = Apri(), utente As New ResultGridTests.Utente
             Calcola(form, "3", "SPE 018")
             Assert.Equal("SPE 018", form.dataResult.Columns(2).HeaderText)
             Assert.Equal({"1,80"}, Portate(form))
             Assert.True(form.pnlComandi.Visible)
             Assert.False(form.Panel1.Enabled)
+
+            Pulisci(form)
+            Calcola(form, "10", "SPE 100")
+            Assert.Equal({"10,00"}, Portate(form))
 
             Pulisci(form)
             form.txtDewPoint.Text = "7"
