@@ -157,6 +157,7 @@ Public Class EnergySaving_2
         Dim width As Integer = CInt(myImage.Width * 0.7)
         Dim height As Integer = CInt(myImage.Height * 0.7)
         e.Graphics.DrawImage(myImage, x + 125, e.MarginBounds.Top, width, height)
+        myImage.Dispose()
 
         Dim cx, yx As Integer
         cx = 32

@@ -141,7 +141,7 @@ Public Class frmCostComp
 
 
         txtPotCmpAria.Text = Format(cmpAriaPotenza, "0.0")
-        txtEffCmpAria.Text = Format(cmpAriaEfficenza, "0.0")
+        txtEffCmpAria.Text = Format(cmpAriaEfficenza, "0.0###")
         TextBox2.Text = flowUM
 
         ' ****************************************************************************************************
@@ -303,9 +303,9 @@ Public Class frmCostComp
         Dim oreAnno_conv As Double = 0.0    ' ore funzionamento annuali
         ' verifico qual è il separatore decimale applicato da windows
         Try
-            ' The Leave handler has already turned dots into commas; this repeats it for the
-            ' energy price. CDbl then parses with the current culture, and a failure leaves 0.
-            cTot_conv = CDbl(TextBox7.Text.Replace(".", ","))
+            ' The Leave handler has already turned dots into the current decimal separator; this
+            ' repeats it for the energy price. CDbl then parses with the current culture, and a failure leaves 0.
+            cTot_conv = CDbl(TextBox7.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator))
         Catch ex As Exception
         End Try
 
@@ -408,7 +408,7 @@ Public Class frmCostComp
 
         ' These are the savings per year. Payback = price difference / savings; for example, 3,000
         ' / 1,200 = 2.50 years. When the price difference is positive and the savings are exactly
-        ' 0, no branch matches and txtPayBack keeps the text of the previous calculation.
+        ' 0, txtPayBack shows that there is no payback.
         Dim risEstalvi As Double = ris1Cmp - ris1nostro
         Dim risPayBack As Double
         ' condizioni risultato
@@ -432,7 +432,7 @@ Public Class frmCostComp
             ' nostro dryer costa meno comprato ma non è competitivo economicamente
             ' andrebbe certamente comprato se si analizza il costo di proprietà
             txtPayBack.Text = "No payback!"
-        ElseIf (risDeltaPrez > 0 And risEstalvi < 0) Then
+        ElseIf (risDeltaPrez > 0 And risEstalvi <= 0) Then
             ' nostro dryer costa di più e non è più competitivo
             ' non andrebbe acquistato in quanto non ottiene ne vantaggio sul costo di proprietà
             ' nè sull'efficienza ne quindi tantomeno sull'ammortizzazione del costo di acquisto
@@ -458,11 +458,12 @@ Public Class frmCostComp
             pd.Document = PrintDoc
             If (pd.ShowDialog() = DialogResult.OK) Then
                 ' The printer chosen in the dialog is copied onto PrintDoc before printing.
-                ' Cancelling prints nothing, and any print error is swallowed.
+                ' Cancelling prints nothing, and any print error is shown to the user.
                 PrintDoc.PrinterSettings = pd.PrinterSettings
                 PrintDoc.Print()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub
     ''' <summary>
@@ -488,6 +489,7 @@ Public Class frmCostComp
         Dim wImg As Integer = Img.Width * 0.7
         Dim hImg As Integer = Img.Height * 0.7
         e.Graphics.DrawImage(Img, leftMargin + 165, 30, wImg, hImg)
+        Img.Dispose()
 
         Dim x As Integer = 1 * 32
         Dim y As Integer = topMargin + 100
@@ -627,6 +629,7 @@ Public Class frmCostComp
         Centrato.Alignment = StringAlignment.Center
 
         e.Graphics.DrawString("Software: " & Variabili_Pubbliche.programma, New Font("arial", 9, FontStyle.Regular), textBrush, HeaderRec, Centrato)
+        textBrush.Dispose()
 
 
     End Sub
@@ -636,7 +639,7 @@ Public Class frmCostComp
     ' -------------------------------------------------------------------------------
     Private Sub PrintDoc_PrintPDF()
         ' Any failure, including a model name that is not a valid file name, skips only that
-        ' statement. Save and Process.Start can then fail without notice.
+        ' statement. A failed delete or save is reported, and no file is opened.
         On Error Resume Next
         FontResolver.Imposta()
         Dim mydoc As New PdfSharp.Pdf.PdfDocument()
@@ -806,10 +809,15 @@ Public Class frmCostComp
 
         ' The file is written to the current working directory and named after the model. An
         ' existing file of that name is deleted first.
+        Err.Clear()
         If (IO.File.Exists(filename)) Then
             IO.File.Delete(filename)
         End If
         mydoc.Save(filename)
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description)
+            Exit Sub
+        End If
         ' This opens the file with the program associated with .pdf.
         Process.Start(filename)
 
@@ -825,7 +833,7 @@ Public Class frmCostComp
     Private Sub TraduciForm()
         ' Any failure to open or read the database leaves the designer or Load texts in place.
         Try
-            Dim cn As New OleDbConnection
+            Using cn As New OleDbConnection
             cn.ConnectionString = My.Settings.DryRatingConnectionString1
             cn.Open()
             Dim dt As New DataTable
@@ -849,6 +857,7 @@ Public Class frmCostComp
                 Catch ex As Exception
                 End Try
             Next
+            End Using
         Catch ex As Exception
         End Try
 
@@ -1006,7 +1015,7 @@ Public Class frmCostComp
         Else
             cmpAriaEfficenza = 0
         End If
-        txtEffCmpAria.Text = Format(cmpAriaEfficenza, "0.00")
+        txtEffCmpAria.Text = Format(cmpAriaEfficenza, "0.0###")
     End Sub
 
     ' ********************************************************************************************************************
@@ -1099,7 +1108,7 @@ Public Class frmCostComp
                         lblPressureDropAt.Text = strPressureLabel & " " & Format(LanrotecPortataRichiesta / 60, "0.0") & " " & "m³/min"
                         Label13.Text = lblPressureDropAt.Text
                         TextBox2.Text = "m³/min"
-                        txtPortataConcorrenza.Text = Format(CDbl(txtPortataConcorrenza.Text) / 60, "0.0")
+                        txtPortataConcorrenza.Text = Format(CDbl(txtPortataConcorrenza.Text) / 60, "0.0###")
                         LanrotecPortataRichiesta /= 60
                     Case 1
 
@@ -1119,7 +1128,7 @@ Public Class frmCostComp
                         lblPressureDropAt.Text = strPressureLabel & " " & Format(LanrotecPortataRichiesta / 55.902, "0.0") & " " & "m³/min"
                         Label13.Text = lblPressureDropAt.Text
                         TextBox2.Text = "m³/min"
-                        txtPortataConcorrenza.Text = Format(CDbl(txtPortataConcorrenza.Text) / 55.902, "0.0")
+                        txtPortataConcorrenza.Text = Format(CDbl(txtPortataConcorrenza.Text) / 55.902, "0.0###")
                         LanrotecPortataRichiesta /= 55.902        ' mi serve per il drop pressure che deve essere a flow rate max
                     Case 1      '  lo trasformo in m³/h
                         cmpAriaEfficenza = cmpAriaEfficenza * 0.9317
@@ -1138,7 +1147,7 @@ Public Class frmCostComp
         End Select
 
         ' The power text is rewritten from cmpAriaPotenza, which no branch changes.
-        txtEffCmpAria.Text = Format(cmpAriaEfficenza, "0.00")
+        txtEffCmpAria.Text = Format(cmpAriaEfficenza, "0.0###")
         txtPotCmpAria.Text = Format(cmpAriaPotenza, "0.0")
 
         ' This must run last so that the next change converts from the unit now displayed.
@@ -1148,9 +1157,9 @@ Public Class frmCostComp
 
     Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.Leave, txtValori3.Leave, TextBox4.Leave, txtPotCmpAria.Leave, txtEffCmpAria.Leave, txtValoriH.Leave, txtValoriC.Leave, txtDeltaPiLanrotec.Leave, txtPortataConcorrenza.Leave, txtPerditeConcorrenza.Leave, txtPerditeConcorrenzaNormalizzate.Leave, txtConsumoLanrotec.Leave
         Dim TextBox1 As TextBox = CType(sender, TextBox)
-        ' Values are kept with a comma decimal, matching the designer defaults "0,1" and "5,5".
+        ' Dots are turned into the decimal separator of the current culture.
         ' Every parse in this class follows the current culture.
-        TextBox1.Text = TextBox1.Text.Replace(".", ",")
+        TextBox1.Text = TextBox1.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
     End Sub
 
