@@ -1060,7 +1060,7 @@ Public Class EnergySaving
     Private Sub TraduciForm()
         Try
             'Traduci DryRating in EnergySaving
-            Dim connection As New OleDbConnection
+            Using connection As New OleDbConnection
             connection.ConnectionString = My.Settings.DryRatingConnectionString1
             connection.Open()
 
@@ -1095,6 +1095,7 @@ Public Class EnergySaving
             btnPrint.Text = dtTraduciForm.Rows(18).Item(1).ToString
             btnExit.Text = dtTraduciForm.Rows(19).Item(1).ToString
 
+            End Using
         Catch ex As Exception
         End Try
     End Sub

@@ -328,7 +328,7 @@ Public Class EnergySaving_2
     Private Sub TraduciForm()
 
         Try
-            Dim conn As New OleDb.OleDbConnection()
+            Using conn As New OleDb.OleDbConnection()
             conn.ConnectionString = My.Settings.DryRatingConnectionString1
             conn.Open()
 
@@ -359,6 +359,7 @@ Public Class EnergySaving_2
             btnStampa.Text = TABELLA.Rows(7)(1).ToString()
             lblConcorrenza.Text = TABELLA.Rows(8)(1).ToString()
 
+            End Using
         Catch ex As Exception
             Exit Sub
         End Try

@@ -370,7 +370,7 @@ Public Class FormMain
             LblRevision.Text = dt.Rows(2).Item(1).ToString & revisione
 
             'PRINT PAGE
-            Dim connection2 As New OleDbConnection
+            Using connection2 As New OleDbConnection
             connection2.ConnectionString = My.Settings.DryRatingConnectionString1
 
             connection2.Open()
@@ -389,6 +389,7 @@ Public Class FormMain
             lblRiferimento.Text = dt2.Rows(0).Item(0).ToString
 
 
+            End Using
         Catch ex As Exception
 
         Finally

@@ -44,7 +44,7 @@ Partial Public Class FormSelection
 
     Private Sub TraduciForm()
         Try
-            Dim connection As New OleDbConnection
+            Using connection As New OleDbConnection
             connection.ConnectionString = My.Settings.DryRatingConnectionString1
             connection.Open()
 
@@ -112,6 +112,7 @@ Partial Public Class FormSelection
             lblNotaDew.Text = tblSetting.Rows(34).Item(1).ToString
 
 
+            End Using
         Catch ex As Exception
 
         End Try

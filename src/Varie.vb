@@ -27,13 +27,14 @@ Module Varie
     ''' </summary>
     Public Function LeggiTesti(ByVal form As String, ByVal lingua As String) As String()
         Dim tabella As New DataTable
-        Dim connessione As New OleDbConnection
-        connessione.ConnectionString = My.Settings.DryRatingConnectionString1
-        connessione.Open()
-        Dim adapter As New OleDbDataAdapter("SELECT [" & Replace(lingua, "]", "]]") & "] FROM tbl_DryRating WHERE form = ? ORDER BY ID", connessione)
-        adapter.SelectCommand.Parameters.AddWithValue("@form", form)
-        adapter.Fill(tabella)
-        connessione.Close()
+        Using connessione As New OleDbConnection
+            connessione.ConnectionString = My.Settings.DryRatingConnectionString1
+            connessione.Open()
+            Dim adapter As New OleDbDataAdapter("SELECT [" & Replace(lingua, "]", "]]") & "] FROM tbl_DryRating WHERE form = ? ORDER BY ID", connessione)
+            adapter.SelectCommand.Parameters.AddWithValue("@form", form)
+            adapter.Fill(tabella)
+            connessione.Close()
+        End Using
 
         Return tabella.Rows.Cast(Of DataRow).Select(Function(riga) riga.Item(0).ToString).ToArray
     End Function
