@@ -813,7 +813,7 @@ Public Class EnergySaving
     End Sub
 
     ''' <summary>
-    ''' Print errors, including any raised while drawing the page, are swallowed.
+    ''' Print errors, including any raised while drawing the page, are shown to the user.
     ''' </summary>
     Private Sub btnPrint_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         Try
@@ -824,6 +824,7 @@ Public Class EnergySaving
                 PrintDoc.Print()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
         End Try
     End Sub 'btnPrint_Click
 

@@ -124,7 +124,7 @@ Public Class EnergySaving_2
 
     Private Sub btnStampa_Click(sender As Object, e As EventArgs) Handles btnStampa.Click
 
-        ' Any printing error is swallowed and the click simply ends.
+        ' Any printing error is shown to the user and the click ends.
         Try
             Dim PrintDg As PrintDialog = New PrintDialog
             PrintDg.Document = PrintDoc
@@ -136,6 +136,7 @@ Public Class EnergySaving_2
                 PrintDoc.Print()
             End If
         Catch ex As Exception
+            MsgBox(ex.Message)
             Exit Sub
         End Try
     End Sub
