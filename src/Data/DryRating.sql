@@ -243,7 +243,7 @@ INSERT INTO tbl_DryRating VALUES (1102, 'ElemGen', 'acqua', 'ACQUA', 'WATER', 'W
 -- tbl_corrispondenza_modelli: one row per cmbModel item, in the list's order (ID order), per family,
 -- cooling (Tipo), frequency (hz) and the refrigerant Gamme_Lanrotec puts in RefString.
 -- ModelloLanrotec = the model name the rating code gives (Modello), NomeNuovo = the name cmbModel lists,
--- indice = the size the rating code is run with (FormSelection.3.vb).
+-- indice = the size the rating code is run with (FormSelection.ModelIndex.vb).
 CREATE TABLE tbl_Famiglie (ID INTEGER PRIMARY KEY, famigliaLanrotec TEXT, famigliaTalsaNor TEXT, famigliaSolvotia TEXT, offsetTalsaNor INTEGER, offsetSolvotia INTEGER, ItemTalsaNor INTEGER, ItemSolvotia INTEGER, Tipo TEXT, hz TEXT, famigliaSolvotiaDenver TEXT, offsetSolvotiaDenver INTEGER, ItemSolvotiaDenver INTEGER, famigliaPrisavel TEXT, offsetPrisavel INTEGER, itemPrisavel TEXT);
 INSERT INTO tbl_Famiglie (ID, famigliaLanrotec, Tipo, hz) VALUES (1, 'SPL', 'aria', '50-60');
 INSERT INTO tbl_Famiglie (ID, famigliaLanrotec, Tipo, hz) VALUES (2, 'NGB', 'aria', '50');
