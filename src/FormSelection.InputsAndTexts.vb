@@ -648,7 +648,7 @@ Partial Public Class FormSelection
     ''' Runs on Leave, not on each text change, so the dot is swapped for the current culture's
     ''' decimal separator only when focus leaves the box, e.g. "12.5" becomes "12,5" in Italian.
     ''' </summary>
-    Private Sub txtAirFlow_TextChanged(sender As Object, e As EventArgs) Handles txtAirFlow.Leave
+    Private Sub txtAirFlow_Leave(sender As Object, e As EventArgs) Handles txtAirFlow.Leave
 
 
         txtAirFlow.Text = txtAirFlow.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)

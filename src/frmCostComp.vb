@@ -991,7 +991,7 @@ Public Class frmCostComp
     ' questa routine calcola la potenza del cmp di aria dell'utente, in seguito all'inserimento da parte di esso 
     ' della sua efficenza. l'efficenza è espressa in kw / (m³/min)
     ' ******************************************************************************************************************************************
-    Private Sub txtEffCmpAria_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEffCmpAria.Leave
+    Private Sub txtEffCmpAria_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtEffCmpAria.Leave
 
         ' This runs on Leave, not on every keystroke. Non-numeric text leaves the stored
         ' efficiency and power unchanged.
@@ -1006,7 +1006,7 @@ Public Class frmCostComp
     ' questa routine calcola l'efficenza del cmp di aria dell'utente, in seguito all'inserimento da parte di esso 
     ' della sua potenza. la potenza qui è espressa in kw
     ' ******************************************************************************************************************************************
-    Private Sub txtPotCmpAria_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPotCmpAria.Leave
+    Private Sub txtPotCmpAria_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPotCmpAria.Leave
         If Not (IsNumeric(txtPotCmpAria.Text)) Then Exit Sub            ' verifiche logiche
         cmpAriaPotenza = CDbl(txtPotCmpAria.Text)
         ' Zero flow gives efficiency 0 instead of dividing by zero.
@@ -1037,7 +1037,7 @@ Public Class frmCostComp
 
         Return rit
     End Function
-    Private Sub txtPortataConcorrenza_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPortataConcorrenza.Leave, txtPerditeConcorrenza.Leave
+    Private Sub txtPortataConcorrenza_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtPortataConcorrenza.Leave, txtPerditeConcorrenza.Leave
         Call CalcolaPortataPerdite()
     End Sub
     Private Sub CalcolaPortataPerdite()
@@ -1155,11 +1155,11 @@ Public Class frmCostComp
 
     End Sub
 
-    Private Sub TextBox7_TextChanged(sender As Object, e As EventArgs) Handles TextBox7.Leave, txtValori3.Leave, TextBox4.Leave, txtPotCmpAria.Leave, txtEffCmpAria.Leave, txtValoriH.Leave, txtValoriC.Leave, txtDeltaPiLanrotec.Leave, txtPortataConcorrenza.Leave, txtPerditeConcorrenza.Leave, txtPerditeConcorrenzaNormalizzate.Leave, txtConsumoLanrotec.Leave
-        Dim TextBox1 As TextBox = CType(sender, TextBox)
+    Private Sub CampiNumerici_Leave(sender As Object, e As EventArgs) Handles TextBox7.Leave, txtValori3.Leave, TextBox4.Leave, txtPotCmpAria.Leave, txtEffCmpAria.Leave, txtValoriH.Leave, txtValoriC.Leave, txtDeltaPiLanrotec.Leave, txtPortataConcorrenza.Leave, txtPerditeConcorrenza.Leave, txtPerditeConcorrenzaNormalizzate.Leave, txtConsumoLanrotec.Leave
+        Dim campo As TextBox = CType(sender, TextBox)
         ' Dots are turned into the decimal separator of the current culture.
         ' Every parse in this class follows the current culture.
-        TextBox1.Text = TextBox1.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
+        campo.Text = campo.Text.Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
 
     End Sub
 
