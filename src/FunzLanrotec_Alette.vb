@@ -38,8 +38,8 @@ Module FunzLanrotec_Alette
         ' squared over 2 * rho gives Pa, and dividing by 100 gives mbar. The first term is the
         ' area change from manifold to connection, the second a 0.5 loss on the connection
         ' velocity.
-        DeltaPinlet_new = ((Flow / Nscamb * 1.293 / InletArManif / 3600) ^ 2 / (2 * rho)) * (1 - (InletArManif / inLetArConn_m2) ^ 2) / 100 _
-            + ((Flow / Nscamb * 1.293 / inLetArConn_m2 / 3600) ^ 2 / (2 * rho)) * 0.5 / 100
+        DeltaPinlet_new = ((Flow / Nscamb * Ro_Aria / InletArManif / 3600) ^ 2 / (2 * rho)) * (1 - (InletArManif / inLetArConn_m2) ^ 2) / 100 _
+            + ((Flow / Nscamb * Ro_Aria / inLetArConn_m2 / 3600) ^ 2 / (2 * rho)) * 0.5 / 100
     End Function
 
     ''' <summary>
@@ -74,7 +74,7 @@ Module FunzLanrotec_Alette
         DegF = Temp * 1.8 + 32 + 460
         muAIR = (0.00068215 + (3.0283 * 10 ^ -5) * DegF - (7.2874 * 10 ^ -9) * DegF ^ 2 + (1.1185 * 10 ^ -12) * DegF ^ 3) * 1.49
         HAA = (DegF ^ 0.5 / (614.51 + 656260 / DegF - 212850000 / DegF ^ 2 + 24148000000 / DegF ^ 3)) * 3.6
-        reynoldsa = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL, OVEL, 1.293, HAA)
+        reynoldsa = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL, OVEL, Ro_Aria, HAA)
         ' With Tx 0.0032 and OVEL about 0.0022, Tx/OVEL is about 1.5. SID therefore becomes 1E20,
         ' and above Re 1000 this gives N = 1 + 0.28665E-4 + 0.207193E-2, about 1.0021.
         If Tx / OVEL < 8 Then
@@ -91,7 +91,7 @@ Module FunzLanrotec_Alette
         XX = 0.617 + 1.724065 * (DiamJet / ArManif) ^ 4 - 3.763194 * (DiamJet / ArManif) ^ 5 _
             + 2.422129 * (DiamJet / ArManif) ^ 6
         PSI = (1 - 2 * XX + XX ^ 2 * (2 * N - 1)) / (XX ^ 2)
-        Return ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * _
+        Return ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * _
             (1 - (HOVEL / ArManif) ^ 2 + PSI) / 100
     End Function
 
@@ -121,20 +121,20 @@ Module FunzLanrotec_Alette
         End Select
         ' Reynolds receives normal flow per unit area with normal density 1.293, so the mass flux
         ' does not depend on line pressure.
-        Re = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL, OVEL, 1.293, HAA)
+        Re = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL, OVEL, Ro_Aria, HAA)
         Select Case Scamb
             Case "HX1"
                 ' Friction factor f = a * Re^b times 4 * LUNGH / OVEL. HX2, HX3 and HX5 share the
                 ' same coefficients. An unmatched Scamb shows a message and returns no value.
-                DpdistribCore_New = ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.6077 * Re ^ (-0.2413) * 4 * LUNGH / OVEL) / 100
+                DpdistribCore_New = ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.6077 * Re ^ (-0.2413) * 4 * LUNGH / OVEL) / 100
             Case "HX2"
-                DpdistribCore_New = ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1274 * Re ^ (-0.0386) * 4 * LUNGH / OVEL) / 100
+                DpdistribCore_New = ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1274 * Re ^ (-0.0386) * 4 * LUNGH / OVEL) / 100
             Case "HX3"
-                DpdistribCore_New = ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1274 * Re ^ (-0.0386) * 4 * LUNGH / OVEL) / 100
+                DpdistribCore_New = ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1274 * Re ^ (-0.0386) * 4 * LUNGH / OVEL) / 100
             Case "HX4"
-                DpdistribCore_New = ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1388 * Re ^ (-0.0596) * 4 * LUNGH / OVEL) / 100
+                DpdistribCore_New = ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1388 * Re ^ (-0.0596) * 4 * LUNGH / OVEL) / 100
             Case "HX5"
-                DpdistribCore_New = ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1274 * Re ^ (-0.0386) * 4 * LUNGH / OVEL) / 100
+                DpdistribCore_New = ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * (0.1274 * Re ^ (-0.0386) * 4 * LUNGH / OVEL) / 100
             Case Else
                 MsgBox("scegliere come scambiatore HX1 o HX2 o HX3 o HX4 o HX5!")
         End Select
@@ -174,7 +174,7 @@ Module FunzLanrotec_Alette
         muair = (0.00068215 + (3.0283 * 10 ^ -5) * TA - (7.2874 * 10 ^ -9) * TA ^ 2 + (1.1185 * 10 ^ -12) * TA ^ 3) * 1.49
         HAA = (TA ^ 0.5 / (614.51 + 656260 / TA - 212850000 / TA ^ 2 + 24148000000 / TA ^ 3)) * 3.6
 
-        Dim Re = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL, OVEL, 1.293, HAA)
+        Dim Re = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL, OVEL, Ro_Aria, HAA)
         If Tx / OVEL < 8 Then
             SIB = 10 ^ 20
         Else
@@ -189,7 +189,7 @@ Module FunzLanrotec_Alette
         ' With sigma = HOVEL / AREAMANIFOUT, the factor on the next line reduces to 2 * sigma *
         ' (sigma - NB).
         XB = 1 - 2 * NB * (HOVEL / AREAMANIFOUT) + (HOVEL / AREAMANIFOUT) ^ 2
-        DeltaPSbocco_new = ((Flow / Nscamb * 1.293 / HOVEL / 3600) ^ 2 / (2 * rho)) * ((HOVEL / AREAMANIFOUT) ^ 2 - 1 + XB) / 100
+        DeltaPSbocco_new = ((Flow / Nscamb * Ro_Aria / HOVEL / 3600) ^ 2 / (2 * rho)) * ((HOVEL / AREAMANIFOUT) ^ 2 - 1 + XB) / 100
     End Function
 
     Function DeltaPDemister(ByVal Flow, ByVal Temp, ByVal Pressione, ByVal Nscamb, ByVal LarghcollettoreSboccoLato1_m, ByVal Largh, ByVal inLetArManifLato2, ByVal coefficiente_demister, ByVal AletezzaDem, ByVal LarghDem, ByVal SPLssDem)
@@ -198,8 +198,8 @@ Module FunzLanrotec_Alette
         ' The first term is the area change from inLetArManifLato2 into the collector of
         ' LarghcollettoreSboccoLato1_m by Largh. The second is coefficiente_demister times
         ' SPLssDem times the dynamic pressure at the demister face AletezzaDem by LarghDem.
-        DeltaPDemister = ((Flow / Nscamb * 1.293 / inLetArManifLato2 / 3600) ^ 2 / (2 * rho)) * (1 - (inLetArManifLato2 / (LarghcollettoreSboccoLato1_m * Largh)) ^ 2) / 100 _
-                + coefficiente_demister * SPLssDem * (Flow / Nscamb * 1.293 / (AletezzaDem * LarghDem) / 3600) ^ 2 / (2 * rho) / 100
+        DeltaPDemister = ((Flow / Nscamb * Ro_Aria / inLetArManifLato2 / 3600) ^ 2 / (2 * rho)) * (1 - (inLetArManifLato2 / (LarghcollettoreSboccoLato1_m * Largh)) ^ 2) / 100 _
+                + coefficiente_demister * SPLssDem * (Flow / Nscamb * Ro_Aria / (AletezzaDem * LarghDem) / 3600) ^ 2 / (2 * rho) / 100
     End Function
 
     Function DeltaPoutLet(ByVal np, ByVal ArConn_m2, ByVal LarghcollettoreUscitaLato2_m, ByVal Altezza2, ByVal Flow, ByVal Temp, ByVal Pressione, ByVal Nscamb)
@@ -208,7 +208,7 @@ Module FunzLanrotec_Alette
         rho = (Pressione + 1) * 29 / (0.08314 * (Temp + 273.15))
         ' Area change from the connection into the outlet section of LarghcollettoreUscitaLato2_m
         ' by Altezza2, plus a fixed 1.5 loss factor, all on the connection velocity.
-        DeltaPoutLet = ((Flow / Nscamb * 1.293 / ArConn_m2 / 3600) ^ 2 / (2 * rho)) * (1 - (ArConn_m2 / AOUT) ^ 2 + 1.5) / 100
+        DeltaPoutLet = ((Flow / Nscamb * Ro_Aria / ArConn_m2 / 3600) ^ 2 / (2 * rho)) * (1 - (ArConn_m2 / AOUT) ^ 2 + 1.5) / 100
     End Function
 
     ''' <summary>
@@ -410,7 +410,7 @@ Module FunzLanrotec_Alette
                     ' Colburn form h = j * G * cp / Pr^(2/3), with G = 1.293 * Flow / Nscamb /
                     ' HOVEL1 taken from normal flow. cp is scaled by 1000 / 4186.8, the joules in
                     ' one kilocalorie.
-                    HA = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, 1.293, HAA) ^ (-0.339) * 1.293 * Flow / Nscamb / HOVEL1 _
+                    HA = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, Ro_Aria, HAA) ^ (-0.339) * Ro_Aria * Flow / Nscamb / HOVEL1 _
                         * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                         / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     ' The wet-air correction applies only on the side where the humid inlet
@@ -430,20 +430,20 @@ Module FunzLanrotec_Alette
                         End If
                     End If
                 ElseIf conF1 = "OSF" Then
-                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, 1.293, HAA)
+                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, Ro_Aria, HAA)
                     ' OSF j-factor in three Reynolds bands. The fits join up: at Re 1500 the upper
                     ' two both give 0.0155, and at Re 500 the lower two both give about 0.0190,
                     ' within 0.3%.
                     If ReAria > 1500 Then
-                        HA = 0.2286 * ReAria ^ (-0.368) * 1.293 * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HA = 0.2286 * ReAria ^ (-0.368) * Ro_Aria * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 1500 And ReAria > 500 Then
-                        HA = 0.0601 * ReAria ^ (-0.1853) * 1.293 * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HA = 0.0601 * ReAria ^ (-0.1853) * Ro_Aria * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 500 Then
-                        HA = 0.5301 * ReAria ^ (-0.536) * 1.293 * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HA = 0.5301 * ReAria ^ (-0.536) * Ro_Aria * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If Config = "ainlet1-aoutlet2" Then
@@ -465,7 +465,7 @@ Module FunzLanrotec_Alette
                 muair = (0.00068215 + (3.0283 * 10 ^ -5) * TA - (7.2874 * 10 ^ -9) * TA ^ 2 + (1.1185 * 10 ^ -12) * TA ^ 3) * 1.49
                 HAA = (TA ^ 0.5 / (614.51 + 656260 / TA - 212850000 / TA ^ 2 + 24148000000 / TA ^ 3)) * 3.6
                 If conF2 = "RLF" Then
-                    HB = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, 1.293, HAA) ^ (-0.339) * 1.293 * Flow / Nscamb / HOVEL2 _
+                    HB = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, Ro_Aria, HAA) ^ (-0.339) * Ro_Aria * Flow / Nscamb / HOVEL2 _
                         * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                         / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     If Config = "ainlet2-aoutlet1" Then
@@ -478,17 +478,17 @@ Module FunzLanrotec_Alette
                         End If
                     End If
                 ElseIf conF2 = "OSF" Then
-                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, 1.293, HAA)
+                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, Ro_Aria, HAA)
                     If ReAria > 1500 Then
-                        HB = 0.2286 * ReAria ^ (-0.368) * 1.293 * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HB = 0.2286 * ReAria ^ (-0.368) * Ro_Aria * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 1500 And ReAria > 500 Then
-                        HB = 0.0601 * ReAria ^ (-0.1853) * 1.293 * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HB = 0.0601 * ReAria ^ (-0.1853) * Ro_Aria * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 500 Then
-                        HB = 0.5301 * ReAria ^ (-0.536) * 1.293 * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HB = 0.5301 * ReAria ^ (-0.536) * Ro_Aria * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If Config = "ainlet2-aoutlet1" Then
@@ -511,7 +511,7 @@ Module FunzLanrotec_Alette
                 muair = (0.00068215 + (3.0283 * 10 ^ -5) * TA - (7.2874 * 10 ^ -9) * TA ^ 2 + (1.1185 * 10 ^ -12) * TA ^ 3) * 1.49
                 HAA = (TA ^ 0.5 / (614.51 + 656260 / TA - 212850000 / TA ^ 2 + 24148000000 / TA ^ 3)) * 3.6
                 If conF1 = "RLF" Then
-                    HA = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, 1.293, HAA) ^ (-0.339) * 1.293 * Flow / Nscamb / HOVEL1 _
+                    HA = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, Ro_Aria, HAA) ^ (-0.339) * Ro_Aria * Flow / Nscamb / HOVEL1 _
                         * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                         / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     DeltaH = (FunzLanrotec_Gas.Umidità_specifica(Temp1in, Pressione, 100) - FunzLanrotec_Gas.Umidità_specifica(Temp1out, Pressione, 100)) * 0.595 _
@@ -522,17 +522,17 @@ Module FunzLanrotec_Alette
                         HA = HA * (0.021 + 0.0829 * DeltaH) / 0.021
                     End If
                 ElseIf conF1 = "OSF" Then
-                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, 1.293, HAA)
+                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL1, OVEL1, Ro_Aria, HAA)
                     If ReAria > 1500 Then
-                        HA = 0.2286 * ReAria ^ (-0.368) * 1.293 * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HA = 0.2286 * ReAria ^ (-0.368) * Ro_Aria * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 1500 And ReAria > 500 Then
-                        HA = 0.0601 * ReAria ^ (-0.1853) * 1.293 * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HA = 0.0601 * ReAria ^ (-0.1853) * Ro_Aria * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 500 Then
-                        HA = 0.5301 * ReAria ^ (-0.536) * 1.293 * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HA = 0.5301 * ReAria ^ (-0.536) * Ro_Aria * (Flow / Nscamb / HOVEL1) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     DeltaH = (FunzLanrotec_Gas.Umidità_specifica(Temp1in, Pressione, 100) - FunzLanrotec_Gas.Umidità_specifica(Temp1out, Pressione, 100)) * 0.595 _
@@ -573,7 +573,7 @@ Module FunzLanrotec_Alette
                 muair = (0.00068215 + (3.0283 * 10 ^ -5) * TA - (7.2874 * 10 ^ -9) * TA ^ 2 + (1.1185 * 10 ^ -12) * TA ^ 3) * 1.49
                 HAA = (TA ^ 0.5 / (614.51 + 656260 / TA - 212850000 / TA ^ 2 + 24148000000 / TA ^ 3)) * 3.6
                 If conF2 = "RLF" Then
-                    HB = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, 1.293, HAA) ^ (-0.339) * 1.293 * Flow / Nscamb / HOVEL2 _
+                    HB = 0.41 * FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, Ro_Aria, HAA) ^ (-0.339) * Ro_Aria * Flow / Nscamb / HOVEL2 _
                         * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                         / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     DeltaH = (FunzLanrotec_Gas.Umidità_specifica(Temp2in, Pressione, 100) - FunzLanrotec_Gas.Umidità_specifica(Temp2out, Pressione, 100)) * 0.595 _
@@ -584,17 +584,17 @@ Module FunzLanrotec_Alette
                         HB = HB * (0.021 + 0.0829 * DeltaH) / 0.021
                     End If
                 ElseIf conF2 = "OSF" Then
-                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, 1.293, HAA)
+                    ReAria = FunzLanrotec_ConvezioneForzata.Reynolds(Flow / Nscamb / HOVEL2, OVEL2, Ro_Aria, HAA)
                     If ReAria > 1500 Then
-                        HB = 0.2286 * ReAria ^ (-0.368) * 1.293 * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HB = 0.2286 * ReAria ^ (-0.368) * Ro_Aria * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 1500 And ReAria > 500 Then
-                        HB = 0.0601 * ReAria ^ (-0.1853) * 1.293 * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HB = 0.0601 * ReAria ^ (-0.1853) * Ro_Aria * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     If ReAria <= 500 Then
-                        HB = 0.5301 * ReAria ^ (-0.536) * 1.293 * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
+                        HB = 0.5301 * ReAria ^ (-0.536) * Ro_Aria * (Flow / Nscamb / HOVEL2) * (FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8) _
                             / FunzLanrotec_ConvezioneForzata.Prandtl(FunzLanrotec_Gas.Cp_Aria(Tmedia, Pressione) * 1000 / 4186.8, HAA, muair) ^ (2 / 3)
                     End If
                     DeltaH = (FunzLanrotec_Gas.Umidità_specifica(Temp2in, Pressione, 100) - FunzLanrotec_Gas.Umidità_specifica(Temp2out, Pressione, 100)) * 0.595 _
@@ -649,7 +649,7 @@ Module FunzLanrotec_Alette
             Case "ainlet1-aoutlet2"
                 ' In this layout CA uses the dry cp of side 2 and CB the enthalpy drop per degree
                 ' of side 1. Condensation on side 1 therefore shows up only in CB.
-                CA = FunzLanrotec_Gas.Cp_Aria((Temp2in + Temp2out) / 2, Pressione) * 1.293 * 1000 / 4186.8 * Flow / Nscamb
+                CA = FunzLanrotec_Gas.Cp_Aria((Temp2in + Temp2out) / 2, Pressione) * Ro_Aria * 1000 / 4186.8 * Flow / Nscamb
                 CB = Flow / Nscamb * (FunzLanrotec_Gas.Entalpia_specifica(Temp1in, Pressione, 100, Wa) - FunzLanrotec_Gas.Entalpia_specifica(Temp1out, Pressione, 100, Wa)) / (Temp1in - Temp1out)
                 ' Wall conduction through plate thickness tc over the mean plate area (LUNGH1 +
                 ' LUNGH2) / 2 * Largh * 2 * np.
@@ -664,7 +664,7 @@ Module FunzLanrotec_Alette
                 ' 1/(NTU^-0.22 * Cr) factor divide by zero.
                 If Deflusso = "X" Then CEpsilon = 1 - Math.Exp(1 / (NTU ^ (-0.22) * Cr) * (Math.Exp(-NTU ^ 0.78 * Cr) - 1))
             Case "ainlet2-aoutlet1"
-                CA = FunzLanrotec_Gas.Cp_Aria((Temp1in + Temp1out) / 2, Pressione) * 1.293 * 1000 / 4186.8 * Flow / Nscamb
+                CA = FunzLanrotec_Gas.Cp_Aria((Temp1in + Temp1out) / 2, Pressione) * Ro_Aria * 1000 / 4186.8 * Flow / Nscamb
                 CB = Flow / Nscamb * (FunzLanrotec_Gas.Entalpia_specifica(Temp2in, Pressione, 100, Wa) - FunzLanrotec_Gas.Entalpia_specifica(Temp2out, Pressione, 100, Wa)) / (Temp2in - Temp2out)
                 UA = 1 / (R1 + R2 + tc / ((LUNGH1 + LUNGH2) / 2 * Largh * 2 * np * 96 * 1.49))
                 NTU = UA / CA

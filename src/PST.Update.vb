@@ -12,7 +12,7 @@ Partial Module PST
         ' becomes 16.67 × 1.0733 = 17.89 m3/min.
         Portata_Aria_m3_min = Portata_Aria_Nm3_h / 60 * 293 / 273
         ' This uses 1.293 kg/Nm3, the density of dry air at 0 °C and 1.013 bar.
-        Portata_Aria_kg_h = Portata_Aria_Nm3_h * 1.293
+        Portata_Aria_kg_h = Portata_Aria_Nm3_h * Ro_Aria
 
         'calcolo entalpie in ingresso alla sezione di lavoro
 
@@ -32,7 +32,7 @@ Partial Module PST
         Temperatura_Aria_uscita_dryer_C = Q_A_A_in_kcal_h / Portata_Aria_Nm3_h / (0.31032 + 4.6 / 10000 * Umidità_specifica(Temperatura_Aria_scarico_condensa_C, Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_OUTevap)) + Temperatura_Aria_scarico_condensa_C
         ' Cp_Aria is converted from kJ to kcal by 0.2388458966 and to a per-Nm3 basis by 1.293.
         ' The vapour term uses 0.595 kcal/g latent heat plus 4.6e-4 kcal/g°C.
-        Entalpia_Aria_uscita_dryer_kcal_Nm3 = Cp_Aria(Temperatura_Aria_uscita_dryer_C, Pressione_Aria_ingresso_dryer_bar_g) * 0.2388458966 * 1.293 * Temperatura_Aria_uscita_dryer_C + (0.595 + Temperatura_Aria_uscita_dryer_C * 4.6 / 10000) * Umidità_specifica(Temperatura_Aria_scarico_condensa_C, Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_OUTevap)
+        Entalpia_Aria_uscita_dryer_kcal_Nm3 = Cp_Aria(Temperatura_Aria_uscita_dryer_C, Pressione_Aria_ingresso_dryer_bar_g) * 0.2388458966 * Ro_Aria * Temperatura_Aria_uscita_dryer_C + (0.595 + Temperatura_Aria_uscita_dryer_C * 4.6 / 10000) * Umidità_specifica(Temperatura_Aria_scarico_condensa_C, Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_OUTevap)
         ' This is computed from Cp_Aria rather than the constant used for the outlet temperature.
         ' It can differ from Q_A_A_in_kcal_h by that Cp difference.
         Q_A_A_OUT_kcal_h = Portata_Aria_Nm3_h * (Entalpia_Aria_uscita_dryer_kcal_Nm3 - Entalpia_Aria_uscita_evaporatore_kcal_Nm3)

@@ -1578,7 +1578,7 @@ Module SPL
         ' m3/min.
         Portata_Aria_m3_min = Portata_Aria_Nm3_h / 60 * 293 / 273
         ' Uses 1.293 kg per Nm3, so 100 Nm3/h is 129.3 kg/h.
-        Portata_Aria_kg_h = Portata_Aria_Nm3_h * 1.293
+        Portata_Aria_kg_h = Portata_Aria_Nm3_h * Ro_Aria
         Entalpia_Aria_ingresso_dryer_kcal_Nm3 = Entalpia_specifica((Temperatura_Aria_ingresso_dryer_C), Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_IN, "aria")
         ' Must run before the evaporator inlet enthalpy, which reads Umidità_Relativa_INevap.
         CalcolaUmiditàRelativaIN_EVAP()
@@ -1593,7 +1593,7 @@ Module SPL
         ' temperature.
         Temperatura_Aria_uscita_dryer_C = Q_A_A_in_kcal_h / Portata_Aria_Nm3_h / (0.31032 + 0.00046 * Umidità_specifica(Temperatura_Aria_scarico_condensa_C, Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_OUTevap)) + Temperatura_Aria_scarico_condensa_C
         ' 0.2388458966 turns kJ into kcal, and 1.293 kg/Nm3 makes the value per Nm3.
-        Entalpia_Aria_uscita_dryer_kcal_Nm3 = Cp_Aria(Temperatura_Aria_uscita_dryer_C, Pressione_Aria_ingresso_dryer_bar_g) * 0.2388458966 * 1.293 * Temperatura_Aria_uscita_dryer_C + (0.595 + (Temperatura_Aria_uscita_dryer_C * 4.6) / 10000) * Umidità_specifica(Temperatura_Aria_scarico_condensa_C, Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_OUTevap)
+        Entalpia_Aria_uscita_dryer_kcal_Nm3 = Cp_Aria(Temperatura_Aria_uscita_dryer_C, Pressione_Aria_ingresso_dryer_bar_g) * 0.2388458966 * Ro_Aria * Temperatura_Aria_uscita_dryer_C + (0.595 + (Temperatura_Aria_uscita_dryer_C * 4.6) / 10000) * Umidità_specifica(Temperatura_Aria_scarico_condensa_C, Pressione_Aria_ingresso_dryer_bar_g, Umidità_Relativa_OUTevap)
         Q_A_A_OUT_kcal_h = Portata_Aria_Nm3_h * (Entalpia_Aria_uscita_dryer_kcal_Nm3 - Entalpia_Aria_uscita_evaporatore_kcal_Nm3)
         Q_evaporatore_kcal_h = Portata_Aria_Nm3_h * (Entalpia_Aria_ingresso_evaporatore_kcal_Nm3 - Entalpia_Aria_uscita_evaporatore_kcal_Nm3)
 
