@@ -39,10 +39,6 @@ Partial Module PST
 
         'calcolo della potenza termica scambiata tra aria e refrigerante in evap e cond
         Q_evaporatore_kcal_h = Portata_Aria_Nm3_h * (Entalpia_Aria_ingresso_evaporatore_kcal_Nm3 - Entalpia_Aria_uscita_evaporatore_kcal_Nm3)
-        ' This first value reads Pot_ass_compress_Calcolata_kW as it stands on entry. It is
-        ' recomputed below, once the compressor power for this call is known. The factor
-        ' 1000*3600/4186.8 = 859.85 turns kW into kcal/h, so 2 kW adds about 1720 kcal/h.
-        Q_condensatore_kcal_h = Q_evaporatore_kcal_h + Pot_ass_compress_Calcolata_kW * 1000 * 3600 / 4186.8
 
         ' Both temperatures come from the same pressure, so Dew equals Bubble here and the mean
         ' equals either.
@@ -101,6 +97,7 @@ Partial Module PST
         'CALCOLO RESA FRIGORIFERA E POT ASSORBITA E POTENZA CONDENSATORE
         Resa_frig_compress_Calcolata_kW = ComprPResa(COMPRESSORE, Temp_media_aspiraz_tra_Dew_e_Bubble_C, Temp_Media_Mandata_tra_Dew_e_Bubble_C)
         Pot_ass_compress_Calcolata_kW = ComprPAss(COMPRESSORE, Temp_media_aspiraz_tra_Dew_e_Bubble_C, Temp_Media_Mandata_tra_Dew_e_Bubble_C)
+        ' The factor 1000*3600/4186.8 = 859.85 turns kW into kcal/h, so 2 kW adds about 1720 kcal/h.
         Q_condensatore_kcal_h = Q_evaporatore_kcal_h + Pot_ass_compress_Calcolata_kW * 1000 * 3600 / 4186.8
 
         If AIR = 1 Then
@@ -415,9 +412,6 @@ Partial Module PST
         Totale_per_progetto_mbar = Dp_imbocco_lato1_mbar + Dp_core_lato1_mbar + Dp_sbocco_lato1_mbar + Dp_demister_mbar + Dp_imbocco_lato2_mbar + Dp_core_lato2_mbar + Dp_sbocco_lato2_mbar + Dp_outlet_mbar
 
 
-        ' This repeats the assignment made before the evaporator CEpsilon call, with the same
-        ' inputs, so the value does not change here.
-        Altezza_circuiti_evap_Lato_aria_mm = Lunghezza_circuiti_aria_lato_1_mm - Lunghezza_circuiti_A_A_lato_1_mm
         ' Each ratio is needed over available, so above 1 means the exchanger falls short. Zero
         ' denominators give Infinity or NaN rather than an error.
         ARIA_ARIA_e_necess_e_disp = Math.Round(Epsilon_necessario_A_A_kcal_h_C / Epsilon_A_A_disponibile_kcal_h_C, 14)
