@@ -151,7 +151,12 @@ Public Class EnergySaving
     Private Sub btnCalculate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalculate.Click
         If ControlloDegliInput() = False Then Exit Sub
         'Aggiorna le variabili col contenuto della maschera
-        AggiornaSettaggi()
+        Try
+            AggiornaSettaggi()
+        Catch ex As InvalidCastException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         ProgressIndicator1.Visible = True
         ProgressIndicator1.Start()
 
@@ -163,9 +168,8 @@ Public Class EnergySaving
     End Sub 'btnCalculate_Click
     Private Function ControlloDegliInput() As Boolean
         ControlloDegliInput = True
-        ' Empty or non-numeric text makes CDbl throw. A zero or negative cost marks the field and
-        ' shows both error labels.
-        If CDbl(txtCostoEnergia.Text) <= 0 Then
+        ' An empty, non-numeric, zero or negative cost marks the field and shows both error labels.
+        If Not IsNumeric(txtCostoEnergia.Text) OrElse CDbl(txtCostoEnergia.Text) <= 0 Then
             txtCostoEnergia.BackColor = Color.FromArgb(255, 221, 221)
             Label6.Visible = True
             Label8.Visible = True
@@ -709,7 +713,12 @@ Public Class EnergySaving
     ''' Keeps the on-screen settings in the shared variables after the form closes.
     ''' </summary>
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        AggiornaSettaggi()
+        Try
+            AggiornaSettaggi()
+        Catch ex As InvalidCastException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         Me.Close()
     End Sub
 
@@ -744,7 +753,12 @@ Public Class EnergySaving
     ''' </summary>
     Private Sub btnSaveUserProfile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveUserProfile.Click
         'Aggiorna le variabili col contenuto della maschera
-        AggiornaSettaggi()
+        Try
+            AggiornaSettaggi()
+        Catch ex As InvalidCastException
+            MsgBox(ex.Message)
+            Exit Sub
+        End Try
         SaveUserProfile()
         UserSettings = True
         FactorySettings = False
@@ -800,12 +814,13 @@ Public Class EnergySaving
 
     ''' <summary>
     ''' Runs on the UI thread, including when DoWork ended with an exception, so the indicator is
-    ''' always stopped.
+    ''' always stopped and the exception is shown.
     ''' </summary>
     Private Sub BackgroundWorker1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker1.RunWorkerCompleted
         ' After Bacground is complete
         ProgressIndicator1.Stop()
         ProgressIndicator1.Visible = False
+        If e.Error IsNot Nothing Then MsgBox(e.Error.Message)
     End Sub
     Private Delegate Sub DelegateAddText(ByVal str As String)
     Private Sub AddText(ByVal str As String)

@@ -2,10 +2,10 @@ Public Class EnergySaving_2
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
 
-        ' An empty box counts as zero, so an empty or zero price stops the calculation. The pink
+        ' An empty, non-numeric or zero price stops the calculation. The pink
         ' colour set below is the marker that controlloCampiValidi looks for, so the two must stay
         ' identical.
-        If CDbl(IIf(txtValori6.Text = "", "0", txtValori6.Text)) = 0 Then
+        If Not IsNumeric(txtValori6.Text) OrElse CDbl(txtValori6.Text) = 0 Then
             MsgBox("Insert a value!")
             txtValori6.BackColor = Color.FromArgb(255, 221, 221)
             Label1.Visible = True
@@ -13,7 +13,7 @@ Public Class EnergySaving_2
             Exit Sub
         End If
 
-        If CDbl(IIf(txtValori2.Text = "", "0", txtValori2.Text)) = 0 Then
+        If Not IsNumeric(txtValori2.Text) OrElse CDbl(txtValori2.Text) = 0 Then
             MsgBox("Insert a value!")
             txtValori2.BackColor = Color.FromArgb(255, 221, 221)
             Label9.Visible = True
@@ -21,11 +21,16 @@ Public Class EnergySaving_2
             Exit Sub
         End If
 
-        If CDbl(IIf(txtValori3.Text = "", "0", txtValori3.Text)) = 0 Then
+        If Not IsNumeric(txtValori3.Text) OrElse CDbl(txtValori3.Text) = 0 Then
             MsgBox("Insert a value!")
             txtValori3.BackColor = Color.FromArgb(255, 221, 221)
             Label10.Visible = True
             Label8.Visible = True
+            Exit Sub
+        End If
+
+        If Not IsNumeric(txtValori4.Text) Then
+            MsgBox("Insert a value!")
             Exit Sub
         End If
 
@@ -47,11 +52,14 @@ Public Class EnergySaving_2
         Dim PressAlternativaZalvitia As Double
         Dim PressAlternativaEsistente As Double
 
-        ' Only psig values are converted to kPa (1 psi = 6.89476 kPa). kPa and mmHg values pass
-        ' through unchanged.
+        ' psig and mmHg values are converted to kPa (1 psi = 6.89476 kPa, 1 mmHg = 0.133322 kPa).
+        ' kPa values pass through unchanged.
         If txtPressureDropMaxAirFlow.Text = "psig" Then
             PressAlternativaZalvitia = PressAltri * 6.89476
             PressAlternativaEsistente = Lanrotec_DeltaPi * 6.89476
+        ElseIf txtPressureDropMaxAirFlow.Text = "mmHg" Then
+            PressAlternativaZalvitia = PressAltri * 0.133322
+            PressAlternativaEsistente = Lanrotec_DeltaPi * 0.133322
         Else
             PressAlternativaZalvitia = PressAltri
             PressAlternativaEsistente = Lanrotec_DeltaPi

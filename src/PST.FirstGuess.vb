@@ -175,9 +175,9 @@ Partial Module PST
 
             Case 1800, 3600
                 If AIR = 1 Then
-                    Portata_Aria_Nm3_h = -37.43 * T_Ambiente + 4057.2
+                    Portata_Aria_Nm3_h = -125.72 * T_Ambiente + 13178
                 Else
-                    Portata_Aria_Nm3_h = 2932
+                    Portata_Aria_Nm3_h = 9906
                 End If
 
         End Select

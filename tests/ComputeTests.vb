@@ -55,6 +55,10 @@ Public Class ComputeTests
             Assert.Equal({"19,10"}, Portate(form))
 
             Pulisci(form)
+            Calcola(form, "120", "PST 1800")
+            Assert.Equal({"157,80"}, Portate(form))
+
+            Pulisci(form)
             form.optAcqua.Checked = True
             form.opt60Hz.Checked = True
             Calcola(form, "20", "PST 340")
