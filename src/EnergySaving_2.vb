@@ -2,9 +2,8 @@ Public Class EnergySaving_2
 
     Private Sub btnCalculate_Click(sender As Object, e As EventArgs) Handles btnCalculate.Click
 
-        ' An empty, non-numeric or zero price stops the calculation. The pink
-        ' colour set below is the marker that controlloCampiValidi looks for, so the two must stay
-        ' identical.
+        ' An empty, non-numeric or zero price stops the calculation. The pink colour set below is
+        ' the marker that controlloCampiValidi looks for, so the two must stay identical.
         If Not IsNumeric(txtValori6.Text) OrElse CDbl(txtValori6.Text) = 0 Then
             MsgBox("Insert a value!")
             txtValori6.BackColor = Color.FromArgb(255, 221, 221)
